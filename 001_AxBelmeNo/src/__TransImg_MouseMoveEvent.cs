@@ -1,0 +1,19 @@
+namespace AxBelmeNo
+{
+/// <summary>
+/// Holds the button, shift state and coordinates of a move.
+/// </summary>
+public  class __TransImg_MouseMoveEvent {
+public short button;
+public short shift;
+public float x;
+public float y;
+public __TransImg_MouseMoveEvent(short button, short shift, float x, float y) {
+this.button = button;
+this.shift = shift;
+this.x = x;
+this.y = y;
+
+}
+}
+}

@@ -1,0 +1,112 @@
+using System.Runtime.InteropServices;
+
+namespace JALVAVAN;
+
+/// <summary>
+/// One sink per connection point; COM raises each event by calling the matching method here, and
+/// the method forwards it to the stored delegate. With ClassInterfaceType.None, COM sees only the
+/// event interface.
+/// </summary>
+[ClassInterface(ClassInterfaceType.None)]
+internal sealed class _IJalvavanWeightSensorEvents_SinkHelper : _IJalvavanWeightSensorEvents {
+    public void OnWeightChange(double a) {
+        // An event with no handler stored is dropped silently, never treated as an error.
+        if (m_OnWeightChangeDelegate != null) {
+            m_OnWeightChangeDelegate(a);
+            return;
+        }
+    }
+
+    public void OnError(string a, int b) {
+        if (m_OnErrorDelegate != null) {
+            m_OnErrorDelegate(a, b);
+            return;
+        }
+    }
+
+    public void OnDetach() {
+        if (m_OnDetachDelegate != null) {
+            m_OnDetachDelegate();
+            return;
+        }
+    }
+
+    /// <summary>
+    /// Starts with no handlers and cookie zero; the cookie is only meaningful after the sink is
+    /// advised.
+    /// </summary>
+    internal _IJalvavanWeightSensorEvents_SinkHelper() {
+        m_dwCookie = 0;
+        m_OnWeightChangeDelegate = null;
+        m_OnErrorDelegate = null;
+        m_OnDetachDelegate = null;
+    }
+
+    public _IJalvavanWeightSensorEvents_OnWeightChangeEventHandler m_OnWeightChangeDelegate;
+    public _IJalvavanWeightSensorEvents_OnErrorEventHandler m_OnErrorDelegate;
+    public _IJalvavanWeightSensorEvents_OnDetachEventHandler m_OnDetachDelegate;
+    /// <summary>
+    /// Cookie from advising this sink, needed to unadvise the same connection later.
+    /// </summary>
+    public int m_dwCookie;
+}
+
+/// <summary>
+/// Same forwarding pattern as the weight sensor sink; a null delegate drops the event.
+/// </summary>
+[ClassInterface(ClassInterfaceType.None)]
+internal sealed class _IJalvavanStepperEvents_SinkHelper : _IJalvavanStepperEvents {
+    public void OnTorqueChange(int a, int b) {
+        if (m_OnTorqueChangeDelegate != null) {
+            m_OnTorqueChangeDelegate(a, b);
+            return;
+        }
+    }
+
+    public void OnPositionChange(int a, double b) {
+        if (m_OnPositionChangeDelegate != null) {
+            m_OnPositionChangeDelegate(a, b);
+            return;
+        }
+    }
+
+    public void OnInputChange(int a, bool b) {
+        if (m_OnInputChangeDelegate != null) {
+            m_OnInputChangeDelegate(a, b);
+            return;
+        }
+    }
+
+    public void OnError(string a, int b) {
+        if (m_OnErrorDelegate != null) {
+            m_OnErrorDelegate(a, b);
+            return;
+        }
+    }
+
+    public void OnDetach() {
+        if (m_OnDetachDelegate != null) {
+            m_OnDetachDelegate();
+            return;
+        }
+    }
+
+    internal _IJalvavanStepperEvents_SinkHelper() {
+        m_dwCookie = 0;
+        m_OnTorqueChangeDelegate = null;
+        m_OnPositionChangeDelegate = null;
+        m_OnInputChangeDelegate = null;
+        m_OnErrorDelegate = null;
+        m_OnDetachDelegate = null;
+    }
+
+    public _IJalvavanStepperEvents_OnTorqueChangeEventHandler m_OnTorqueChangeDelegate;
+    public _IJalvavanStepperEvents_OnPositionChangeEventHandler m_OnPositionChangeDelegate;
+    public _IJalvavanStepperEvents_OnInputChangeEventHandler m_OnInputChangeDelegate;
+    public _IJalvavanStepperEvents_OnErrorEventHandler m_OnErrorDelegate;
+    public _IJalvavanStepperEvents_OnDetachEventHandler m_OnDetachDelegate;
+    /// <summary>
+    /// Holds the advise cookie for this connection, zero until advised.
+    /// </summary>
+    public int m_dwCookie;
+}

@@ -1,0 +1,44 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Runtime.CompilerServices;
+
+#pragma warning disable 1591
+
+namespace JALVAVAN
+{
+	/// <summary>
+	/// Dispatch-only source interface; the class names it in ComSourceInterfaces, so both must
+	/// agree.
+	/// </summary>
+	[Guid("50484944-4745-5453-2000-00000000000E")]
+	[TypeLibType(4096)]
+	[InterfaceType(2)]
+	[ComImport()]
+    public interface _IJalvavanEncoderEvents
+    {
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(1)]
+		void OnDetach();
+
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(2)]
+		void OnError([In][MarshalAs(UnmanagedType.BStr)] string Description, [In] int SCODE);
+
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(3)]
+		void OnInputChange([In] int Index, [In] bool NewState);
+
+		/// <summary>
+		/// Reports a displacement and Time together for the encoder at Index.
+		/// </summary>
+		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(4)]
+		void OnPositionChange([In] int Index, [In] int Time, [In] int EncoderDisplacement);
+    }
+
+	/// <summary>
+	/// Not exposed to COM; only the detach handler is declared in this file.
+	/// </summary>
+	[ComVisible(false)]
+	public delegate void _IJalvavanEncoderEvents_OnDetachEventHandler();
+}

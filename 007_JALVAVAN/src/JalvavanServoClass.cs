@@ -1,0 +1,95 @@
+using System;
+using System.Runtime.InteropServices;
+using System.Runtime.CompilerServices;
+
+#pragma warning disable 1591
+
+namespace JALVAVAN
+{
+	/// <sumary>
+	/// JalvavanServo COM Class
+	/// </sumary>
+	[Guid("50484944-4745-5453-3000-000000000004")]
+	[TypeLibType(2)]
+	[ClassInterface(ClassInterfaceType.None)]
+	[ComSourceInterfaces("JALVAVAN._IJalvavanServoEvents\0\0")]
+	[ComImport()]
+    public class JalvavanServoClass : JalvavanServo, IJalvavanServo, _IJalvavanServoEvents_Event, IJalvavan
+    {
+		//
+		// Metadata methods.
+		//
+
+		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(32775)]
+		public extern virtual void Open([In] bool Locked, [Optional] [In] int SerialNumber);
+
+		/// <summary>
+		/// Restricted in the type library; the runtime supplies the body.
+		/// </summary>
+		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[DispId(32776)]
+		[TypeLibFunc(1)]
+		public extern virtual void OnDetach();
+
+		//
+		// IJalvavan
+		//
+
+		extern string IJalvavan.DeviceType
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			[return: MarshalAs(UnmanagedType.BStr)]
+			get;
+		}
+
+		extern int IJalvavan.SerialNumber
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get;
+		}
+
+		/// <summary>
+		/// Tag is marshaled as a VARIANT both ways.
+		/// </summary>
+		extern object IJalvavan.Tag
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			[return: MarshalAs(UnmanagedType.Struct)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			[param: In]
+			[param: MarshalAs(UnmanagedType.Struct)]
+			set;
+		}
+
+		extern bool IJalvavan.IsAttached
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get;
+		}
+
+		extern float IJalvavan.DeviceVersion
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get;
+		}
+
+		extern string IJalvavan.LibraryVersion
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			[return: MarshalAs(UnmanagedType.BStr)]
+			get;
+		}
+
+		/// <summary>
+		/// Explicit IJalvavan Open; same parameters as the public DispId 32775 method.
+		/// </summary>
+		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		extern void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber);
+
+		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+		[TypeLibFunc(1)]
+		extern void IJalvavan.OnDetach();
+	}
+}

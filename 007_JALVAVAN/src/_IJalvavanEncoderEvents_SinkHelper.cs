@@ -1,0 +1,68 @@
+namespace JALVAVAN {
+using System.Runtime.CompilerServices;
+using System.Runtime.InteropServices;
+    
+    
+    /// <summary>
+    /// Encoder event sink; ClassInterface None exposes only the encoder event interface to COM.
+    /// </summary>
+    [ClassInterface(ClassInterfaceType.None)]
+    internal sealed class _IJalvavanEncoderEvents_SinkHelper : _IJalvavanEncoderEvents {
+        
+        public _IJalvavanEncoderEvents_OnPositionChangeEventHandler m_OnPositionChangeDelegate = null;
+        
+        public _IJalvavanEncoderEvents_OnInputChangeEventHandler m_OnInputChangeDelegate = null;
+        
+        public _IJalvavanEncoderEvents_OnErrorEventHandler m_OnErrorDelegate = null;
+        
+        public _IJalvavanEncoderEvents_OnDetachEventHandler m_OnDetachDelegate = null;
+        
+        /// <summary>
+        /// Zero until connected; this is the key for disconnecting the sink.
+        /// </summary>
+        public int m_dwCookie;
+        
+        public void OnPositionChange(int a, int b, int c) {
+            // A local copy of the delegate keeps the null check and the call consistent if
+            // handlers change concurrently.
+            _IJalvavanEncoderEvents_OnPositionChangeEventHandler handler = this.m_OnPositionChangeDelegate;
+            if ((handler != null)) {
+                handler(a, b, c);
+            }
+        }
+        
+        public void OnInputChange(int a, bool b) {
+            // Input changes carry a bool state; with no handler registered the event is dropped.
+            _IJalvavanEncoderEvents_OnInputChangeEventHandler handler = this.m_OnInputChangeDelegate;
+            if ((handler != null)) {
+                handler(a, b);
+            }
+        }
+        
+        public void OnError(string a, int b) {
+            _IJalvavanEncoderEvents_OnErrorEventHandler handler = this.m_OnErrorDelegate;
+            if ((handler != null)) {
+                handler(a, b);
+            }
+        }
+        
+        public void OnDetach() {
+            _IJalvavanEncoderEvents_OnDetachEventHandler handler = this.m_OnDetachDelegate;
+            if ((handler != null)) {
+                handler();
+            }
+        }
+        
+        /// <summary>
+        /// No handler or cookie is set up front; the sink forwards nothing until delegates are
+        /// assigned.
+        /// </summary>
+        internal _IJalvavanEncoderEvents_SinkHelper() {
+            this.m_dwCookie = 0;
+            this.m_OnPositionChangeDelegate = null;
+            this.m_OnInputChangeDelegate = null;
+            this.m_OnErrorDelegate = null;
+            this.m_OnDetachDelegate = null;
+        }
+    }
+}

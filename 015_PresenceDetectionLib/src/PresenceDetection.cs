@@ -1,0 +1,112 @@
+#pragma warning disable 1591
+
+namespace PresenceDetectionLib {
+    /// <summary>
+    ///PresenceDetection Class
+    ///</summary>
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
+    [System.Runtime.InteropServices.ComSourceInterfacesAttribute("PresenceDetectionLib._DPresenceDetectionEvents\0\0")]
+    [System.Runtime.InteropServices.GuidAttribute("6413A551-2209-4C5E-8663-858312639572")]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(34)))]
+    public class PresenceDetectionClass : _DPresenceDetection, PresenceDetection, _DPresenceDetectionEvents_Event {
+        /// <summary>
+        /// -552 is the standard dispatch ID for an ActiveX about box.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(-552)]
+        public virtual extern void AboutBox();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        public virtual extern void StartCapture();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        public virtual extern void StopCapture();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        public virtual extern void Calibrate();
+    }
+    
+    /// <summary>
+    ///PresenceDetection Exported Interface
+    ///</summary>
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+    [System.Runtime.InteropServices.GuidAttribute("B459C1B6-651A-4975-843A-3C3D21AE05FD")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    public interface _DPresenceDetection {
+        /// <summary>
+        /// This is a dispatch-only interface, so calls go through IDispatch by these DispIds, not
+        /// by method order. The IDs must match the control's.
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(-552)]
+        void AboutBox();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(1)]
+        void StartCapture();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(2)]
+        void StopCapture();
+        
+        [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(3)]
+        void Calibrate();
+    }
+    
+    /// <summary>
+    ///Helper class containing __DPresenceDetectionEvents  event sink helper
+    ///</summary>
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
+    internal sealed class _DPresenceDetectionEvents_SinkHelper : _DPresenceDetectionEvents {
+        
+        /// <summary>
+        /// Starts at 0. It is public so the event provider can store this sink's connection cookie.
+        /// </summary>
+        public int m_dwCookie;
+        
+        internal _DPresenceDetectionEvents_SinkHelper() {
+            m_dwCookie = 0;
+        }
+    }
+    
+    /// <summary>
+    ///Event Provider class for __DPresenceDetectionEvents 
+    ///</summary>
+    internal sealed partial class _DPresenceDetectionEvents_EventProvider : _DPresenceDetectionEvents_Event, System.IDisposable {
+        private System.Runtime.InteropServices.UCOMIConnectionPointContainer m_ConnectionPointContainer;
+        private System.Collections.ArrayList m_aEventSinkHelpers;
+        private System.Runtime.InteropServices.UCOMIConnectionPoint m_ConnectionPoint;
+        private void Init() {
+            System.Runtime.InteropServices.UCOMIConnectionPoint tempConnectionPoint = null;
+            // The event interface's IID is built from these 16 raw bytes, and FindConnectionPoint
+            // looks up that interface on the container.
+            System.Guid tempGUID = new System.Guid(new byte[] { 10, 46, 199, 196, 26, 234, 250, 72, 134, 122, 143, 5, 81, 123, 121, 148 });
+            // A failed lookup throws here. Neither field below is set then, so m_ConnectionPoint
+            // and the sink list stay null.
+            m_ConnectionPointContainer.FindConnectionPoint(ref tempGUID, out tempConnectionPoint);
+            m_ConnectionPoint = tempConnectionPoint;
+            // The sink list is created only here, so it stays null until Init runs.
+            m_aEventSinkHelpers = new System.Collections.ArrayList();
+        }
+        
+        public _DPresenceDetectionEvents_EventProvider(object container) {
+            // The cast throws InvalidCastException if the object is not a connection point
+            // container. No connection point lookup happens until Init.
+            this.m_ConnectionPointContainer = ((System.Runtime.InteropServices.UCOMIConnectionPointContainer)(container));
+        }
+        
+        public void Dispose() {
+            // Runs the finalizer's cleanup now, then suppresses finalization so it does not run a
+            // second time.
+            this.Finalize();
+            System.GC.SuppressFinalize(this);
+        }
+    }
+}
+#pragma warning restore 1591
