@@ -327,6 +327,9 @@ namespace AxLaserPointerTrackingLib
     public class AxLaserPointerTrackingEventMulticaster
         : LaserPointerTrackingLib._DLaserPointerTrackingEvents
     {
+        /// <summary>
+        /// Owning wrapper control; assigned only in the constructor, never replaced.
+        /// </summary>
         private AxLaserPointerTracking parent;
 
         public AxLaserPointerTrackingEventMulticaster(AxLaserPointerTracking parent)

@@ -120,4 +120,18 @@ namespace AxMotionDetectionLib
 			}
 		}
 	}
+
+	/// <summary>
+	/// Event sink for the control; the event interface declares no events, so nothing is
+	/// forwarded to the parent.
+	/// </summary>
+	public class AxMotionDetectionEventMulticaster : MotionDetectionLib._DMotionDetectionEvents
+	{
+		private AxMotionDetection parent;
+
+		public AxMotionDetectionEventMulticaster(AxMotionDetection parent)
+		{
+			this.parent = parent;
+		}
+	}
 }

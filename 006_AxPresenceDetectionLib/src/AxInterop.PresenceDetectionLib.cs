@@ -198,4 +198,17 @@ namespace AxPresenceDetectionLib {
             }
         }
     }
+    
+    /// <summary>
+    /// Event sink for the control; the event interface declares no events, so nothing is
+    /// forwarded to the parent.
+    /// </summary>
+    public class AxPresenceDetectionEventMulticaster : PresenceDetectionLib._DPresenceDetectionEvents {
+        
+        private AxPresenceDetection parent;
+        
+        public AxPresenceDetectionEventMulticaster(AxPresenceDetection parent) {
+            this.parent = parent;
+        }
+    }
 }

@@ -90,6 +90,30 @@ namespace LaserPointerTrackingLib {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispId(4)]
         public virtual extern void StopCapture();
+
+        [DispId(1)]
+        public virtual extern int LaserX { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(1)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(1)] set; }
+
+        [DispId(2)]
+        public virtual extern int LaserY { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(2)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(2)] set; }
+
+        [DispId(5)]
+        public virtual extern int BoundsLeft { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(5)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(5)] set; }
+
+        [DispId(6)]
+        public virtual extern int BoundsRight { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(6)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(6)] set; }
+
+        [DispId(7)]
+        public virtual extern int BoundsTop { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(7)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(7)] set; }
+
+        [DispId(8)]
+        public virtual extern int BoundsBottom { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(8)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(8)] set; }
+
+        [DispId(9)]
+        public virtual extern float CursorX { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(9)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(9)] set; }
+
+        [DispId(10)]
+        public virtual extern float CursorY { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(10)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] [DispId(10)] set; }
     }
     
     /// <summary>
@@ -118,5 +142,57 @@ namespace LaserPointerTrackingLib {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         [DispId(4)]
         void StopCapture();
+
+        [DispId(1)]
+        int LaserX { [DispId(1)] get; [DispId(1)] set; }
+
+        [DispId(2)]
+        int LaserY { [DispId(2)] get; [DispId(2)] set; }
+
+        [DispId(5)]
+        int BoundsLeft { [DispId(5)] get; [DispId(5)] set; }
+
+        [DispId(6)]
+        int BoundsRight { [DispId(6)] get; [DispId(6)] set; }
+
+        [DispId(7)]
+        int BoundsTop { [DispId(7)] get; [DispId(7)] set; }
+
+        [DispId(8)]
+        int BoundsBottom { [DispId(8)] get; [DispId(8)] set; }
+
+        [DispId(9)]
+        float CursorX { [DispId(9)] get; [DispId(9)] set; }
+
+        [DispId(10)]
+        float CursorY { [DispId(10)] get; [DispId(10)] set; }
+    }
+    
+    /// <summary>
+    ///_DLaserPointerTrackingEvents
+    ///</summary>
+    [ComImport()]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
+    [Guid("C931C70B-1D70-49BE-81B2-01DE9B169673")]
+    [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+    public interface _DLaserPointerTrackingEvents {
+    }
+    
+    /// <summary>
+    ///_DLaserPointerTrackingEvents_Event
+    ///</summary>
+    [ComEventInterface(typeof(_DLaserPointerTrackingEvents), typeof(_DLaserPointerTrackingEvents_EventProvider))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
+    [ComVisible(false)]
+    public interface _DLaserPointerTrackingEvents_Event {
+    }
+    
+    /// <summary>
+    ///LaserPointerTracking
+    ///</summary>
+    [ComImport()]
+    [Guid("B0D63F03-73A3-485B-9DE2-C4B381D88CBA")]
+    [CoClass(typeof(LaserPointerTrackingClass))]
+    public interface LaserPointerTracking : _DLaserPointerTracking, _DLaserPointerTrackingEvents_Event {
     }
 }

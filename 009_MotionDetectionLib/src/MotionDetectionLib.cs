@@ -43,6 +43,29 @@ namespace MotionDetectionLib
 		[DispId(3)]
 		void StopCapture();
 		#endregion
+
+		#region Properties
+		[DispId(4)]
+		double MotionLevel { [DispId(4)] get; [DispId(4)] set; }
+		#endregion
+	}
+
+
+	[ComImport, Guid("3927144F-E3BD-4954-93B5-66BC837F7F15"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
+	public interface _DMotionDetectionEvents
+	{
+	}
+
+
+	[ComEventInterface(typeof(_DMotionDetectionEvents), typeof(_DMotionDetectionEvents_EventProvider)), TypeLibType(TypeLibTypeFlags.FHidden), ComVisible(false)]
+	public interface _DMotionDetectionEvents_Event
+	{
+	}
+
+
+	[ComImport, Guid("6384EADE-62E0-438F-9210-FE132A228EBE"), CoClass(typeof(MotionDetectionClass))]
+	public interface MotionDetection : _DMotionDetection, _DMotionDetectionEvents_Event
+	{
 	}
 
 
@@ -145,6 +168,26 @@ namespace MotionDetectionLib
 
 			GC.SuppressFinalize(this);
 		}
+
+		/// <summary>
+		///   Unadvises every sink and releases the connection point; Dispose calls it.
+		/// </summary>
+#pragma warning disable CS0465
+		public void Finalize()
+#pragma warning restore CS0465
+		{
+			lock (this)
+			{
+				try
+				{
+					if (m_ConnectionPoint == null) return;
+					foreach (_DMotionDetectionEvents_SinkHelper sink in m_aEventSinkHelpers)
+						m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+				}
+				catch (Exception) { }
+			}
+		}
 	}
 
 
@@ -166,6 +209,11 @@ namespace MotionDetectionLib
 		public virtual extern void StartCapture();
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(3)]
 		public virtual extern void StopCapture();
+		#endregion
+
+		#region Properties
+		[DispId(4)]
+		public virtual extern double MotionLevel { [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(4)] get; [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(4)] set; }
 		#endregion
 	}
 }

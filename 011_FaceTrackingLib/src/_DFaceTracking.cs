@@ -19,5 +19,17 @@ namespace FaceTrackingLib
         void StopCapture();
         [DispId(3), MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
         void Calibrate();
+        [DispId(4)]
+        short FaceX { [DispId(4)] get; [DispId(4)] set; }
+        [DispId(5)]
+        short FaceY { [DispId(5)] get; [DispId(5)] set; }
+        [DispId(6)]
+        short FaceWidth { [DispId(6)] get; [DispId(6)] set; }
+        [DispId(7)]
+        short FaceHeight { [DispId(7)] get; [DispId(7)] set; }
+        [DispId(8)]
+        bool FacePresent { [DispId(8)] get; [DispId(8)] set; }
+        [DispId(9)]
+        bool DrawFaceRectangles { [DispId(9)] get; [DispId(9)] set; }
     }
 }

@@ -38,5 +38,27 @@ namespace FaceTrackingLib
             this.Finalize();
             GC.SuppressFinalize(this);
         }
+
+        /// <summary>
+        /// Unadvises every sink and releases the connection point; Dispose calls it.
+        /// </summary>
+#pragma warning disable CS0465
+        public void Finalize()
+#pragma warning restore CS0465
+        {
+            lock (this)
+            {
+                try
+                {
+                    if (this.m_ConnectionPoint == null) return;
+                    foreach (_DFaceTrackingEvents_SinkHelper sink in this.m_aEventSinkHelpers)
+                        this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                    Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+                catch (Exception)
+                {
+                }
+            }
+        }
     }
 }

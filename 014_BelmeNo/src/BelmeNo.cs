@@ -239,5 +239,101 @@ namespace BelmeNo {
         [TypeLibFunc(((short)(64)))]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string VBVersion();
+        
+        /// <summary>
+        /// The properties of _TransImg, with its DispIds; like the methods they have no managed body.
+        /// </summary>
+        [DispId(0x6803000B)]
+        public virtual extern bool AutoSize { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000B)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000B)] [param: In()] set; }
+        
+        [DispId(0x6803000A)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint BackColor { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000A)] [return: ComAliasName("stdole.OLE_COLOR")] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x6803000A)] [param: In()] [param: ComAliasName("stdole.OLE_COLOR")] set; }
+        
+        [DispId(0x68030009)]
+        public virtual extern eBorderStyle BorderStyle { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030009)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030009)] [param: In()] set; }
+        
+        [DispId(0x68030008)]
+        public virtual extern bool DrawCheckPattern { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030008)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030008)] [param: In()] set; }
+        
+        [DispId(0x68030007)]
+        public virtual extern bool Enabled { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030007)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030007)] [param: In()] set; }
+        
+        [DispId(0x68030006)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint MaskColor { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030006)] [return: ComAliasName("stdole.OLE_COLOR")] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030006)] [param: In()] [param: ComAliasName("stdole.OLE_COLOR")] set; }
+        
+        [DispId(0x68030005)]
+        public virtual extern stdole.StdPicture MouseIcon { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030005)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030005)] [param: In()] [param: MarshalAs(UnmanagedType.Interface)] set; }
+        
+        [DispId(0x68030004)]
+        public virtual extern VBRUN.MousePointerConstants MousePointer { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030004)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030004)] [param: In()] set; }
+        
+        [DispId(0x68030003)]
+        public virtual extern stdole.StdPicture Picture { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030003)] [return: MarshalAs(UnmanagedType.Interface)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030003)] [param: In()] [param: MarshalAs(UnmanagedType.Interface)] set; }
+        
+        [DispId(0x68030002)]
+        public virtual extern bool Stretch { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030002)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030002)] [param: In()] set; }
+        
+        [DispId(0x68030001)]
+        public virtual extern string ToolTipText { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030001)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030001)] [param: In()] [param: MarshalAs(UnmanagedType.BStr)] set; }
+        
+        [DispId(0x68030000)]
+        public virtual extern string URLPicture { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030000)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030000)] [param: In()] [param: MarshalAs(UnmanagedType.BStr)] set; }
+        
+        [DispId(0x68030011)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        public virtual extern uint CheckColor { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030011)] [return: ComAliasName("stdole.OLE_COLOR")] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030011)] [param: In()] [param: ComAliasName("stdole.OLE_COLOR")] set; }
+        
+        [DispId(0x68030012)]
+        public virtual extern bool Transparent { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030012)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030012)] [param: In()] set; }
+        
+        [DispId(0x68030014)]
+        public virtual extern int hDC { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030014)] get; }
+        
+        [DispId(0x68030013)]
+        public virtual extern int hwnd { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030013)] get; }
+        
+        [DispId(0x68030018)]
+        public virtual extern bool FlipHoriz { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030018)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030018)] [param: In()] set; }
+        
+        [DispId(0x68030017)]
+        public virtual extern bool FlipVert { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030017)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030017)] [param: In()] set; }
+        
+        [DispId(0x68030016)]
+        public virtual extern string URLMouseIcon { [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030016)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [DispId(0x68030016)] [param: In()] [param: MarshalAs(UnmanagedType.BStr)] set; }
+        
+        /// <summary>
+        /// The events of __TransImg_Event; the runtime routes add and remove to __TransImg_EventProvider.
+        /// </summary>
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_MouseDownEventHandler MouseDown;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_MouseMoveEventHandler MouseMove;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_MouseUpEventHandler MouseUp;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_ClickEventHandler Click;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_DblClickEventHandler DblClick;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_RightClickEventHandler RightClick;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_ResizeEventHandler Resize;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_KeyUpEventHandler KeyUp;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_KeyDownEventHandler KeyDown;
+        
+        [method: MethodImpl(MethodImplOptions.InternalCall)]
+        public virtual extern event __TransImg_KeyPressEventHandler KeyPress;
     }
 }

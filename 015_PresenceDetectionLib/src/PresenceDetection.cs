@@ -28,6 +28,27 @@ namespace PresenceDetectionLib {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(3)]
         public virtual extern void Calibrate();
+        
+        [System.Runtime.InteropServices.DispIdAttribute(4)]
+        public virtual extern uint PresentImage { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(4)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(4)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(5)]
+        public virtual extern uint AbsentImage { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(5)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(5)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(6)]
+        public virtual extern double PresenceMatch { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(6)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(6)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(7)]
+        public virtual extern int ActivePixels { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(7)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(7)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(8)]
+        public virtual extern double HistogramMatch { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(8)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(8)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(9)]
+        public virtual extern double NormMatch { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(9)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(9)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(10)]
+        public virtual extern bool UseMask { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(10)] get; [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(10)] set; }
     }
     
     /// <summary>
@@ -57,6 +78,52 @@ namespace PresenceDetectionLib {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(3)]
         void Calibrate();
+        
+        [System.Runtime.InteropServices.DispIdAttribute(4)]
+        uint PresentImage { [System.Runtime.InteropServices.DispIdAttribute(4)] get; [System.Runtime.InteropServices.DispIdAttribute(4)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(5)]
+        uint AbsentImage { [System.Runtime.InteropServices.DispIdAttribute(5)] get; [System.Runtime.InteropServices.DispIdAttribute(5)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(6)]
+        double PresenceMatch { [System.Runtime.InteropServices.DispIdAttribute(6)] get; [System.Runtime.InteropServices.DispIdAttribute(6)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(7)]
+        int ActivePixels { [System.Runtime.InteropServices.DispIdAttribute(7)] get; [System.Runtime.InteropServices.DispIdAttribute(7)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(8)]
+        double HistogramMatch { [System.Runtime.InteropServices.DispIdAttribute(8)] get; [System.Runtime.InteropServices.DispIdAttribute(8)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(9)]
+        double NormMatch { [System.Runtime.InteropServices.DispIdAttribute(9)] get; [System.Runtime.InteropServices.DispIdAttribute(9)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(10)]
+        bool UseMask { [System.Runtime.InteropServices.DispIdAttribute(10)] get; [System.Runtime.InteropServices.DispIdAttribute(10)] set; }
+    }
+    
+    /// <summary>
+    ///Event interface for PresenceDetection Control
+    ///</summary>
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+    [System.Runtime.InteropServices.GuidAttribute("C4C72E0A-EA1A-48FA-867A-8F05517B7994")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4112)))]
+    public interface _DPresenceDetectionEvents {
+    }
+    
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DPresenceDetectionEvents), typeof(_DPresenceDetectionEvents_EventProvider))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface _DPresenceDetectionEvents_Event {
+    }
+    
+    /// <summary>
+    ///PresenceDetection class interface; it shares the Guid of _DPresenceDetection
+    ///</summary>
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    [System.Runtime.InteropServices.GuidAttribute("B459C1B6-651A-4975-843A-3C3D21AE05FD")]
+    [System.Runtime.InteropServices.CoClassAttribute(typeof(PresenceDetectionClass))]
+    public interface PresenceDetection : _DPresenceDetection, _DPresenceDetectionEvents_Event {
     }
     
     /// <summary>
@@ -106,6 +173,24 @@ namespace PresenceDetectionLib {
             // second time.
             this.Finalize();
             System.GC.SuppressFinalize(this);
+        }
+        
+        /// <summary>
+        /// Unadvises every sink and releases the connection point; Dispose calls it.
+        /// </summary>
+#pragma warning disable CS0465
+        public void Finalize() {
+#pragma warning restore CS0465
+            lock (this) {
+                try {
+                    if (m_ConnectionPoint == null) return;
+                    foreach (_DPresenceDetectionEvents_SinkHelper sink in m_aEventSinkHelpers)
+                        m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+                }
+                catch (System.Exception) {
+                }
+            }
         }
     }
 }

@@ -66,6 +66,24 @@ namespace ObjectTrackingLib
             this.Finalize();
             System.GC.SuppressFinalize(this);
         }
+        
+        /// <summary>
+        /// Unadvises every sink and releases the connection point; Dispose calls it.
+        /// </summary>
+#pragma warning disable CS0465
+        public void Finalize() {
+#pragma warning restore CS0465
+            lock (this) {
+                try {
+                    if (this.m_ConnectionPoint == null) return;
+                    foreach (_DObjectTrackingEvents_SinkHelper sink in this.m_aEventSinkHelpers)
+                        this.m_ConnectionPoint.Unadvise(sink.m_dwCookie);
+                    System.Runtime.InteropServices.Marshal.ReleaseComObject(this.m_ConnectionPoint);
+                }
+                catch (System.Exception) {
+                }
+            }
+        }
     }
 
     [System.Runtime.InteropServices.ComImport]
@@ -90,6 +108,21 @@ namespace ObjectTrackingLib
         [System.Runtime.InteropServices.DispIdAttribute(3)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern  void Calibrate();
+        
+        [System.Runtime.InteropServices.DispIdAttribute(4)]
+        public virtual extern short ObjectX { [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(4)] get; [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(4)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(5)]
+        public virtual extern short ObjectY { [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(5)] get; [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(5)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(6)]
+        public virtual extern short ObjectWidth { [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(6)] get; [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(6)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(7)]
+        public virtual extern short ObjectHeight { [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(7)] get; [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(7)] set; }
+        
+        [System.Runtime.InteropServices.DispIdAttribute(8)]
+        public virtual extern float ObjectAngle { [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(8)] get; [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [System.Runtime.InteropServices.DispIdAttribute(8)] set; }
     }
 
     /// <summary>
@@ -123,6 +156,47 @@ namespace ObjectTrackingLib
         [System.Runtime.InteropServices.DispIdAttribute(3)]
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         void Calibrate();
+        
+        /// <summary>
+        /// Position and size use DispIds 4 to 7 and the angle 8, as the face tracking control's
+        /// face rectangle does.
+        /// </summary>
+        [System.Runtime.InteropServices.DispIdAttribute(4)]
+        short ObjectX { [System.Runtime.InteropServices.DispIdAttribute(4)] get; [System.Runtime.InteropServices.DispIdAttribute(4)] set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(5)]
+        short ObjectY { [System.Runtime.InteropServices.DispIdAttribute(5)] get; [System.Runtime.InteropServices.DispIdAttribute(5)] set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(6)]
+        short ObjectWidth { [System.Runtime.InteropServices.DispIdAttribute(6)] get; [System.Runtime.InteropServices.DispIdAttribute(6)] set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(7)]
+        short ObjectHeight { [System.Runtime.InteropServices.DispIdAttribute(7)] get; [System.Runtime.InteropServices.DispIdAttribute(7)] set; }
+
+        [System.Runtime.InteropServices.DispIdAttribute(8)]
+        float ObjectAngle { [System.Runtime.InteropServices.DispIdAttribute(8)] get; [System.Runtime.InteropServices.DispIdAttribute(8)] set; }
+    }
+
+    [System.Runtime.InteropServices.ComImport]
+    [System.Runtime.InteropServices.GuidAttribute("07C5A5F0-B4A8-44DE-9C2E-ED49A45D4E21")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+    [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
+    public interface _DObjectTrackingEvents {
+    }
+
+    [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DObjectTrackingEvents), typeof(_DObjectTrackingEvents_EventProvider))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
+    [System.Runtime.InteropServices.ComVisibleAttribute(false)]
+    public interface _DObjectTrackingEvents_Event {
+    }
+
+    /// <summary>
+    /// Class interface of ObjectTrackingClass; it shares the Guid of _DObjectTracking.
+    /// </summary>
+    [System.Runtime.InteropServices.ComImport]
+    [System.Runtime.InteropServices.GuidAttribute("B5774B0A-10EE-45EB-9B87-3E4B5683EB72")]
+    [System.Runtime.InteropServices.CoClassAttribute(typeof(ObjectTrackingClass))]
+    public interface ObjectTracking : _DObjectTracking, _DObjectTrackingEvents_Event {
     }
 }
 #pragma warning restore 1591
