@@ -36,7 +36,7 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
-        public virtual extern void OnDetach();
+        extern void JALVAVAN.IJalvavanAccelerometer.OnDetach();
         
         /// <summary>
         /// The accelerometer reports acceleration per Index as a double under DispId 32755. The
@@ -125,12 +125,21 @@ namespace JALVAVAN
         extern void JALVAVAN.IJalvavan.Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         /// <summary>
-        /// The FRestricted flag on this explicit OnDetach matches the public OnDetach above, and
-        /// the two should be kept in step.
+        /// The FRestricted flag on this explicit OnDetach matches the OnDetach above, and the
+        /// two should be kept in step.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavan.OnDetach();
+        
+        /// <summary>
+        /// The events of _IJalvavanAccelerometerEvents_Event, hooked up through the COM connection
+        /// point. C# allows no method and event of one name in a class, so the OnDetach method
+        /// above is implemented explicitly.
+        /// </summary>
+        public virtual extern event _IJalvavanAccelerometerEvents_OnDetachEventHandler OnDetach;
+        public virtual extern event _IJalvavanAccelerometerEvents_OnErrorEventHandler OnError;
+        public virtual extern event _IJalvavanAccelerometerEvents_OnAccelerationChangeEventHandler OnAccelerationChange;
     }
     
     /// <summary>
@@ -159,7 +168,7 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
-        public virtual extern void OnDetach();
+        extern void JALVAVAN.IJalvavanAdvancedServo.OnDetach();
         
         /// <summary>
         /// The MaxVelocity getter and setter share DispId 32752. A COM property get and put use one
@@ -269,6 +278,15 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavan.OnDetach();
+        
+        /// <summary>
+        /// The events of _IJalvavanAdvancedServoEvents_Event, hooked up through the COM connection
+        /// point. C# allows no method and event of one name in a class, so the OnDetach method
+        /// above is implemented explicitly.
+        /// </summary>
+        public virtual extern event _IJalvavanAdvancedServoEvents_OnDetachEventHandler OnDetach;
+        public virtual extern event _IJalvavanAdvancedServoEvents_OnErrorEventHandler OnError;
+        public virtual extern event _IJalvavanAdvancedServoEvents_OnPositionChangeEventHandler OnPositionChange;
     }
     
     /// <summary>
@@ -279,7 +297,7 @@ namespace JALVAVAN
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-3000-00000000000E")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("JALVAVAN._IJalvavanEncoderEvents\0\0")]
     [System.Runtime.InteropServices.ComImportAttribute()]
-    public class JalvavanEncoderClass : IJalvavanEncoder, JalvavanEncoder, _IJalvavanEncoderEvents_Event, IJalvavan
+    public partial class JalvavanEncoderClass : IJalvavanEncoder, JalvavanEncoder, _IJalvavanEncoderEvents_Event, IJalvavan
     {
         
         /// <summary>
@@ -288,11 +306,6 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
-        
-        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
-        public virtual extern void OnDetach();
         
         /// <summary>
         /// The encoder's InputState uses DispId 104, while the stepper's InputState uses 32758.
@@ -384,7 +397,7 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
-        public virtual extern void OnDetach();
+        extern void JALVAVAN.IJalvavanHumiditySensor.OnDetach();
         
         /// <summary>
         /// The explicit IJalvavan block here is the same as in the other board classes. A
@@ -444,6 +457,16 @@ namespace JALVAVAN
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavan.OnDetach();
+        
+        /// <summary>
+        /// The events of _IJalvavanHumiditySensorEvents_Event, hooked up through the COM connection
+        /// point. C# allows no method and event of one name in a class, so the OnDetach method
+        /// above is implemented explicitly.
+        /// </summary>
+        public virtual extern event _IJalvavanHumiditySensorEvents_OnDetachEventHandler OnDetach;
+        public virtual extern event _IJalvavanHumiditySensorEvents_OnErrorEventHandler OnError;
+        public virtual extern event _IJalvavanHumiditySensorEvents_OnTemperatureChangeEventHandler OnTemperatureChange;
+        public virtual extern event _IJalvavanHumiditySensorEvents_OnHumidityChangeEventHandler OnHumidityChange;
     }
     
     /// <summary>

@@ -143,6 +143,14 @@ namespace JALVAVAN
         /// </summary>
         [SpecialName, DispId(110), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         int get_SensorValue([In] int Index);
+        /// <summary>
+        /// NumOutputs and OutputState take free ids beside InputState (0x68). OutputState is the
+        /// indexer, named so that Visual Basic reads and writes IFKit.OutputState(Index).
+        /// </summary>
+        [DispId(0x66)]
+        int NumOutputs { [DispId(0x66), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; }
+        [DispId(0x69), IndexerName("OutputState")]
+        bool this[[In] int Index] { [DispId(0x69), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [DispId(0x69), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: In] set; }
     }
 
     [Guid("50484944-4745-5453-1000-00000000000D"), TypeLibType((short) 0x1040), ComImport]
@@ -237,5 +245,11 @@ namespace JALVAVAN
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008), TypeLibFunc((short) 1)]
         void OnDetach();
+        /// <summary>
+        /// The indexer, named so that Visual Basic reads and writes Servo.MotorPosition(Index);
+        /// Index selects the motor.
+        /// </summary>
+        [DispId(0x7ff0), IndexerName("MotorPosition")]
+        double this[[In] int Index] { [DispId(0x7ff0), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [DispId(0x7ff0), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: In] set; }
     }
 }

@@ -158,6 +158,36 @@ namespace JALVAVAN {
 			}
 		}
 		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanAdvancedServoEvents_OnDetachEventHandler _IJalvavanAdvancedServoEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanAdvancedServoEvents_OnErrorEventHandler _IJalvavanAdvancedServoEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		event _IJalvavanAdvancedServoEvents_OnPositionChangeEventHandler _IJalvavanAdvancedServoEvents_Event.OnPositionChange { add { add_OnPositionChange(value); } remove { remove_OnPositionChange(value); } }
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize() {
+			System.Threading.Monitor.Enter(this);
+			try {
+				if (null != m_ConnectionPoint) {
+					System.Int32 count = m_aEventSinkHelpers.Count;
+					for (System.Int32 index = 0; index < count; index = (index + 1)) {
+						_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanAdvancedServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
+						m_ConnectionPoint.Unadvise(__eventSinkHelper.m_dwCookie);
+					}
+					System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			} catch (System.Exception) {
+			} finally {
+				System.Threading.Monitor.Exit(this);
+			}
+		}
+#pragma warning restore 465
+		/// <summary>
 		/// The cast throws InvalidCastException when the object does not expose the connection
 		/// point container interface. Nothing is advised until a handler is added.
 		/// </summary>
@@ -275,6 +305,35 @@ namespace JALVAVAN {
 				System.Threading.Monitor.Exit(this);
 			}
 		}
+		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanServoEvents_OnDetachEventHandler _IJalvavanServoEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanServoEvents_OnErrorEventHandler _IJalvavanServoEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize() {
+			System.Threading.Monitor.Enter(this);
+			try {
+				if (null != m_ConnectionPoint) {
+					System.Int32 count = m_aEventSinkHelpers.Count;
+					for (System.Int32 index = 0; index < count; index = (index + 1)) {
+						_IJalvavanServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
+						m_ConnectionPoint.Unadvise(__eventSinkHelper.m_dwCookie);
+					}
+					System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			} catch (System.Exception) {
+			} finally {
+				System.Threading.Monitor.Exit(this);
+			}
+		}
+#pragma warning restore 465
 		public _IJalvavanServoEvents_EventProvider(System.Object connectionPointContainer) {
 			m_ConnectionPointContainer = ((System.Runtime.InteropServices.UCOMIConnectionPointContainer) (connectionPointContainer));
 		}
@@ -424,6 +483,36 @@ namespace JALVAVAN {
 				System.Threading.Monitor.Exit(this);
 			}
 		}
+		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanRFIDEvents_OnDetachEventHandler _IJalvavanRFIDEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanRFIDEvents_OnErrorEventHandler _IJalvavanRFIDEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		event _IJalvavanRFIDEvents_OnTagEventHandler _IJalvavanRFIDEvents_Event.OnTag { add { add_OnTag(value); } remove { remove_OnTag(value); } }
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize() {
+			System.Threading.Monitor.Enter(this);
+			try {
+				if (null != m_ConnectionPoint) {
+					System.Int32 count = m_aEventSinkHelpers.Count;
+					for (System.Int32 index = 0; index < count; index = (index + 1)) {
+						_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = ((_IJalvavanRFIDEvents_SinkHelper) (m_aEventSinkHelpers[index]));
+						m_ConnectionPoint.Unadvise(__eventSinkHelper.m_dwCookie);
+					}
+					System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			} catch (System.Exception) {
+			} finally {
+				System.Threading.Monitor.Exit(this);
+			}
+		}
+#pragma warning restore 465
 		public _IJalvavanRFIDEvents_EventProvider(System.Object connectionPointContainer) {
 			m_ConnectionPointContainer = ((System.Runtime.InteropServices.UCOMIConnectionPointContainer) (connectionPointContainer));
 		}

@@ -46,4 +46,16 @@ namespace JALVAVAN
 
 	[ComVisible(false)]
 	public delegate void _IJalvavanAccelerometerEvents_OnErrorEventHandler([In][MarshalAs(UnmanagedType.BStr)] string Description, [In] int SCODE);
+
+	/// <summary>
+	/// Event view of _IJalvavanAccelerometerEvents for .NET clients (WithEvents, +=).
+	/// </summary>
+	[TypeLibType(16)]
+	[ComVisible(false)]
+    public interface _IJalvavanAccelerometerEvents_Event
+    {
+		event _IJalvavanAccelerometerEvents_OnDetachEventHandler OnDetach;
+		event _IJalvavanAccelerometerEvents_OnErrorEventHandler OnError;
+		event _IJalvavanAccelerometerEvents_OnAccelerationChangeEventHandler OnAccelerationChange;
+    }
 }

@@ -42,4 +42,18 @@ namespace JALVAVAN
 	/// </summary>
 	[ComVisible(false)]
 	public delegate void _IJalvavanAdvancedServoEvents_OnPositionChangeEventHandler([In] int Index, [In] float Position);
+
+	/// <summary>
+	/// Event view of _IJalvavanAdvancedServoEvents for .NET clients (WithEvents, +=); the runtime
+	/// connects it through the event provider.
+	/// </summary>
+	[ComEventInterface(typeof(_IJalvavanAdvancedServoEvents), typeof(_IJalvavanAdvancedServoEvents_EventProvider))]
+	[TypeLibType(16)]
+	[ComVisible(false)]
+    public interface _IJalvavanAdvancedServoEvents_Event
+    {
+		event _IJalvavanAdvancedServoEvents_OnDetachEventHandler OnDetach;
+		event _IJalvavanAdvancedServoEvents_OnErrorEventHandler OnError;
+		event _IJalvavanAdvancedServoEvents_OnPositionChangeEventHandler OnPositionChange;
+    }
 }

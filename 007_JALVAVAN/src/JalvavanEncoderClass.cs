@@ -9,20 +9,12 @@ namespace JALVAVAN
 	/// <sumary>
 	/// JalvavanEncoder COM Class
 	/// </sumary>
-	[Guid("50484944-4745-5453-3000-00000000000E")]
-	[TypeLibType(2)]
-	[ClassInterface(ClassInterfaceType.None)]
-	[ComSourceInterfaces("JALVAVAN._IJalvavanEncoderEvents\0\0")]
-	[ComImport()]
-    public class JalvavanEncoderClass : JalvavanEncoder, IJalvavanEncoder
+	// The attributes and the rest of this class (Open, IJalvavan) stand in Interop.JALVAVAN.3.cs.
+    public partial class JalvavanEncoderClass : JalvavanEncoder, IJalvavanEncoder
     {
 		//
 		// Metadata methods.
 		//
-
-		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[DispId(32775)]
-		public extern virtual void Open([In] bool Locked, [Optional] [In] int SerialNumber);
 
 		/// <summary>
 		/// The runtime, not managed code, supplies this body; the DispId must match the type
@@ -31,6 +23,16 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanEncoder.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanEncoderEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanEncoderEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanEncoderEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanEncoderEvents_OnInputChangeEventHandler OnInputChange;
+		public virtual extern event _IJalvavanEncoderEvents_OnPositionChangeEventHandler OnPositionChange;
 	}
 }

@@ -41,4 +41,24 @@ namespace JALVAVAN
 	/// </summary>
 	[ComVisible(false)]
 	public delegate void _IJalvavanEncoderEvents_OnDetachEventHandler();
+
+	/// <summary>
+	/// Event view of _IJalvavanEncoderEvents for .NET clients (WithEvents, +=).
+	/// </summary>
+	[TypeLibType(16)]
+	[ComVisible(false)]
+    public interface _IJalvavanEncoderEvents_Event
+    {
+		event _IJalvavanEncoderEvents_OnDetachEventHandler OnDetach;
+		event _IJalvavanEncoderEvents_OnErrorEventHandler OnError;
+		event _IJalvavanEncoderEvents_OnInputChangeEventHandler OnInputChange;
+		event _IJalvavanEncoderEvents_OnPositionChangeEventHandler OnPositionChange;
+    }
+
+	[ComVisible(false)]
+	public delegate void _IJalvavanEncoderEvents_OnErrorEventHandler([In][MarshalAs(UnmanagedType.BStr)] string Description, [In] int SCODE);
+	[ComVisible(false)]
+	public delegate void _IJalvavanEncoderEvents_OnInputChangeEventHandler([In] int Index, [In] bool NewState);
+	[ComVisible(false)]
+	public delegate void _IJalvavanEncoderEvents_OnPositionChangeEventHandler([In] int Index, [In] int Time, [In] int EncoderDisplacement);
 }

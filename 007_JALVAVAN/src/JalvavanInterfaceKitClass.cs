@@ -21,7 +21,7 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanInterfaceKit.OnDetach();
 
 		/// <summary>
 		/// Index selects one input channel; valid range is decided by the COM object, and
@@ -65,6 +65,24 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.DispId(110)]
 		public virtual extern int get_SensorValue([System.Runtime.InteropServices.In] int Index);
+
+		[System.Runtime.InteropServices.DispId(102)]
+		public virtual extern int NumOutputs
+		{
+			get;
+		}
+
+		/// <summary>
+		/// OutputState, the indexer of IJalvavanInterfaceKit; Index selects the output channel.
+		/// </summary>
+		[System.Runtime.InteropServices.DispId(105)]
+		[System.Runtime.CompilerServices.IndexerName("OutputState")]
+		public virtual extern bool this[[System.Runtime.InteropServices.In] int Index]
+		{
+			get;
+			[param: System.Runtime.InteropServices.In]
+			set;
+		}
 
 		/// <summary>
 		/// Explicit implementations of the shared IJalvavan interface, reached only through an
@@ -118,5 +136,15 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanInterfaceKitEvents_Event, hooked up through the COM connection
+		/// point. C# allows no method and event of one name in a class, so the OnDetach method
+		/// above is implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanInterfaceKitEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanInterfaceKitEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanInterfaceKitEvents_OnInputChangeEventHandler OnInputChange;
+		public virtual extern event _IJalvavanInterfaceKitEvents_OnSensorChangeEventHandler OnSensorChange;
 	}
 }

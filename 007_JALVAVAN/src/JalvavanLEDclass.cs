@@ -23,7 +23,7 @@ namespace JALVAVAN
 		/// </summary>
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanLED.OnDetach();
 
 		extern string JALVAVAN.IJalvavan.DeviceType
 		{
@@ -71,5 +71,13 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanLEDEvents_Event, hooked up through the COM connection point. C#
+		/// allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanLEDEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanLEDEvents_OnErrorEventHandler OnError;
 	}
 }

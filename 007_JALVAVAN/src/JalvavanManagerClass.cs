@@ -18,5 +18,12 @@ namespace JALVAVAN
 		[System.Runtime.InteropServices.DispId(-4)]
 		[return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.CustomMarshaler, MarshalType="System.Runtime.InteropServices.CustomMarshalers.EnumeratorToEnumVariantMarshaler, CustomMarshalers, Version=1.0.3300.0, Culture=neutral, PublicKeyToken=b03f5f7f11d50a3a")]
 		public virtual extern System.Collections.IEnumerator GetEnumerator();
+
+		/// <summary>
+		/// The events of _IJalvavanManagerEvents_Event, hooked up through the COM connection point.
+		/// </summary>
+		public virtual extern event _IJalvavanManagerEvents_OnAttachEventHandler OnAttach;
+		public virtual extern event _IJalvavanManagerEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanManagerEvents_OnErrorEventHandler OnError;
 	}
 }

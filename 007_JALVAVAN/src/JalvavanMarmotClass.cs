@@ -24,7 +24,7 @@ namespace JALVAVAN
 		/// </summary>
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanMarmot.OnDetach();
 
 		extern string JALVAVAN.IJalvavan.DeviceType
 		{
@@ -73,5 +73,16 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanMarmotEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanMarmotEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanMarmotEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanMarmotEvents_OnButtonDownEventHandler OnButtonDown;
+		public virtual extern event _IJalvavanMarmotEvents_OnButtonUpEventHandler OnButtonUp;
+		public virtual extern event _IJalvavanMarmotEvents_OnMoveEventHandler OnMove;
 	}
 }

@@ -16,7 +16,7 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanMotorControl.OnDetach();
 
 		/// <summary>
 		/// Index selects the motor; the getter and setter share DispId 32752 as one indexed COM
@@ -87,5 +87,16 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanMotorControlEvents_Event, hooked up through the COM connection
+		/// point. C# allows no method and event of one name in a class, so the OnDetach method
+		/// above is implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanMotorControlEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanMotorControlEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanMotorControlEvents_OnInputChangeEventHandler OnInputChange;
+		public virtual extern event _IJalvavanMotorControlEvents_OnMotorChangeEventHandler OnMotorChange;
+		public virtual extern event _IJalvavanMotorControlEvents_OnTorqueChangeEventHandler OnTorqueChange;
 	}
 }

@@ -16,7 +16,7 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanPower.OnDetach();
 
 		/// <summary>
 		/// Frequency is a float per output Index; get and put share DispId 1 as one indexed
@@ -94,5 +94,14 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanPowerEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanPowerEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanPowerEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanPowerEvents_OnCurrentChangeEventHandler OnCurrentChange;
 	}
 }

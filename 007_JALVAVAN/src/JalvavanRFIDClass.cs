@@ -24,7 +24,7 @@ namespace JALVAVAN
 		/// </summary>
 		[System.Runtime.InteropServices.DispId(32776)]
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
-		public virtual extern void OnDetach();
+		extern void JALVAVAN.IJalvavanRFID.OnDetach();
 
 		extern string JALVAVAN.IJalvavan.DeviceType
 		{
@@ -72,5 +72,14 @@ namespace JALVAVAN
 
 		[System.Runtime.InteropServices.TypeLibFunc(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
 		extern void JALVAVAN.IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanRFIDEvents_Event, hooked up through the COM connection point. C#
+		/// allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanRFIDEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanRFIDEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanRFIDEvents_OnTagEventHandler OnTag;
 	}
 }

@@ -30,7 +30,21 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanServo.OnDetach();
+
+		/// <summary>
+		/// MotorPosition, the indexer of IJalvavanServo; Index selects the motor.
+		/// </summary>
+		[DispId(32752)]
+		[IndexerName("MotorPosition")]
+		public virtual extern double this[[In] int Index]
+		{
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get;
+			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			[param: In]
+			set;
+		}
 
 		//
 		// IJalvavan
@@ -91,5 +105,13 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
 		extern void IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanServoEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanServoEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanServoEvents_OnErrorEventHandler OnError;
 	}
 }

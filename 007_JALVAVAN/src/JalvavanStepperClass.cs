@@ -31,7 +31,7 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanStepper.OnDetach();
 
 		//
 		// Acceleration
@@ -161,5 +161,16 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
 		extern void IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanStepperEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanStepperEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanStepperEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanStepperEvents_OnInputChangeEventHandler OnInputChange;
+		public virtual extern event _IJalvavanStepperEvents_OnPositionChangeEventHandler OnPositionChange;
+		public virtual extern event _IJalvavanStepperEvents_OnTorqueChangeEventHandler OnTorqueChange;
 	}
 }

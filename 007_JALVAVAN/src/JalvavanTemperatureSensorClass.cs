@@ -30,7 +30,7 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanTemperatureSensor.OnDetach();
 
 		//
 		// Temperature
@@ -100,5 +100,14 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
 		extern void IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanTemperatureSensorEvents_Event, hooked up through the COM
+		/// connection point. C# allows no method and event of one name in a class, so the OnDetach
+		/// method above is implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanTemperatureSensorEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanTemperatureSensorEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanTemperatureSensorEvents_OnTemperatureChangeEventHandler OnTemperatureChange;
 	}
 }

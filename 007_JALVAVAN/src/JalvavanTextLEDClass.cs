@@ -30,7 +30,7 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanTextLED.OnDetach();
 
 		//
 		// IJalvavan
@@ -91,5 +91,13 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
 		extern void IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanTextLEDEvents_Event, hooked up through the COM connection point.
+		/// C# allows no method and event of one name in a class, so the OnDetach method above is
+		/// implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanTextLEDEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanTextLEDEvents_OnErrorEventHandler OnError;
 	}
 }

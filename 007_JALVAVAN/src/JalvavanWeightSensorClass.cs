@@ -30,7 +30,7 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		public extern virtual void OnDetach();
+		extern void IJalvavanWeightSensor.OnDetach();
 
 		//
 		// IJalvavan
@@ -91,5 +91,14 @@ namespace JALVAVAN
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
 		extern void IJalvavan.OnDetach();
+
+		/// <summary>
+		/// The events of _IJalvavanWeightSensorEvents_Event, hooked up through the COM connection
+		/// point. C# allows no method and event of one name in a class, so the OnDetach method
+		/// above is implemented explicitly.
+		/// </summary>
+		public virtual extern event _IJalvavanWeightSensorEvents_OnDetachEventHandler OnDetach;
+		public virtual extern event _IJalvavanWeightSensorEvents_OnErrorEventHandler OnError;
+		public virtual extern event _IJalvavanWeightSensorEvents_OnWeightChangeEventHandler OnWeightChange;
 	}
 }

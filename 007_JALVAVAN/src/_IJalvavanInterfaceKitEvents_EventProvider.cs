@@ -213,6 +213,41 @@ namespace JALVAVAN
             }
         }
 
+		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanInterfaceKitEvents_OnDetachEventHandler _IJalvavanInterfaceKitEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanInterfaceKitEvents_OnErrorEventHandler _IJalvavanInterfaceKitEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		event _IJalvavanInterfaceKitEvents_OnInputChangeEventHandler _IJalvavanInterfaceKitEvents_Event.OnInputChange { add { add_OnInputChange(value); } remove { remove_OnInputChange(value); } }
+		event _IJalvavanInterfaceKitEvents_OnSensorChangeEventHandler _IJalvavanInterfaceKitEvents_Event.OnSensorChange { add { add_OnSensorChange(value); } remove { remove_OnSensorChange(value); } }
+
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize()
+		{
+            lock(this)
+            {
+				try
+				{
+					if(m_ConnectionPoint != null)
+					{
+						foreach(_IJalvavanInterfaceKitEvents_SinkHelper tmpSinkHelper in m_aEventSinkHelpers)
+							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
+						Marshal.ReleaseComObject(m_ConnectionPoint);
+						m_ConnectionPoint = null;
+						m_aEventSinkHelpers = null;
+					}
+				}
+				catch(Exception)
+				{
+				}
+            }
+		}
+#pragma warning restore 465
+
 		public _IJalvavanInterfaceKitEvents_EventProvider(Object objectContainer)
 		{
 			m_ConnectionPointContainer = (UCOMIConnectionPointContainer)objectContainer;

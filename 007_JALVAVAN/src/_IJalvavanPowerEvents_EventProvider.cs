@@ -159,6 +159,40 @@ namespace JALVAVAN
         }
 
 		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanPowerEvents_OnDetachEventHandler _IJalvavanPowerEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanPowerEvents_OnErrorEventHandler _IJalvavanPowerEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		event _IJalvavanPowerEvents_OnCurrentChangeEventHandler _IJalvavanPowerEvents_Event.OnCurrentChange { add { add_OnCurrentChange(value); } remove { remove_OnCurrentChange(value); } }
+
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize()
+		{
+            lock(this)
+            {
+				try
+				{
+					if(m_ConnectionPoint != null)
+					{
+						foreach(_IJalvavanPowerEvents_SinkHelper tmpSinkHelper in m_aEventSinkHelpers)
+							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
+						Marshal.ReleaseComObject(m_ConnectionPoint);
+						m_ConnectionPoint = null;
+						m_aEventSinkHelpers = null;
+					}
+				}
+				catch(Exception)
+				{
+				}
+            }
+		}
+#pragma warning restore 465
+
+		/// <summary>
 		/// The cast throws InvalidCastException if the object does not implement the connection
 		/// point container interface.
 		/// </summary>

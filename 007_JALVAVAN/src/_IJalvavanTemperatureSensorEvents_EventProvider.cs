@@ -168,6 +168,40 @@ namespace JALVAVAN
             }
         }
 
+		/// <summary>
+		/// The events of the _Event interface, each forwarded to its add_ and remove_ method above.
+		/// </summary>
+		event _IJalvavanTemperatureSensorEvents_OnDetachEventHandler _IJalvavanTemperatureSensorEvents_Event.OnDetach { add { add_OnDetach(value); } remove { remove_OnDetach(value); } }
+		event _IJalvavanTemperatureSensorEvents_OnErrorEventHandler _IJalvavanTemperatureSensorEvents_Event.OnError { add { add_OnError(value); } remove { remove_OnError(value); } }
+		event _IJalvavanTemperatureSensorEvents_OnTemperatureChangeEventHandler _IJalvavanTemperatureSensorEvents_Event.OnTemperatureChange { add { add_OnTemperatureChange(value); } remove { remove_OnTemperatureChange(value); } }
+
+		/// <summary>
+		/// Unadvises every sink still connected and releases the connection point; Dispose calls
+		/// it. Errors are dropped, since the COM object may already be gone.
+		/// </summary>
+#pragma warning disable 465
+		public void Finalize()
+		{
+            lock(this)
+            {
+				try
+				{
+					if(m_ConnectionPoint != null)
+					{
+						foreach(_IJalvavanTemperatureSensorEvents_SinkHelper tmpSinkHelper in m_aEventSinkHelpers)
+							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
+						Marshal.ReleaseComObject(m_ConnectionPoint);
+						m_ConnectionPoint = null;
+						m_aEventSinkHelpers = null;
+					}
+				}
+				catch(Exception)
+				{
+				}
+            }
+		}
+#pragma warning restore 465
+
 		public _IJalvavanTemperatureSensorEvents_EventProvider(Object objectContainer)
 		{
 			m_ConnectionPointContainer = (UCOMIConnectionPointContainer)objectContainer;

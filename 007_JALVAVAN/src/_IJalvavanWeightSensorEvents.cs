@@ -9,7 +9,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event ids here must match the library's source interface, since dispatch is by DispId.
 	/// </summary>
-	[Guid("50484944-4745-5453-2000-00000000000F")]
+	[Guid("50484944-4745-5453-2000-000000000008")]
 	[TypeLibType(4096)]
 	[InterfaceType(2)]
 	[ComVisible(false)]
@@ -23,9 +23,28 @@ namespace JALVAVAN
 		void OnError([In][MarshalAs(UnmanagedType.BStr)] string Description, [In] int SCODE);
 
 		/// <summary>
-		/// Weight arrives as a 32-bit integer, unlike the double accelerations.
+		/// Weight arrives as a double, with no Index: the board has one scale.
 		/// </summary>
 		[DispId(3)]
-		void OnWeightChange([In] int Index, [In] Int32 Weight);
+		void OnWeightChange([In] double Weight);
     }
+
+	/// <summary>
+	/// Event view of _IJalvavanWeightSensorEvents for .NET clients (WithEvents, +=).
+	/// </summary>
+	[TypeLibType(16)]
+	[ComVisible(false)]
+    public interface _IJalvavanWeightSensorEvents_Event
+    {
+		event _IJalvavanWeightSensorEvents_OnDetachEventHandler OnDetach;
+		event _IJalvavanWeightSensorEvents_OnErrorEventHandler OnError;
+		event _IJalvavanWeightSensorEvents_OnWeightChangeEventHandler OnWeightChange;
+    }
+
+	[ComVisible(false)]
+	public delegate void _IJalvavanWeightSensorEvents_OnDetachEventHandler();
+	[ComVisible(false)]
+	public delegate void _IJalvavanWeightSensorEvents_OnErrorEventHandler([In][MarshalAs(UnmanagedType.BStr)] string Description, [In] int SCODE);
+	[ComVisible(false)]
+	public delegate void _IJalvavanWeightSensorEvents_OnWeightChangeEventHandler([In] double Weight);
 }
