@@ -12,7 +12,7 @@ namespace AxLaserPointerTrackingLib
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
     [System.Windows.Forms.AxHost.ClsidAttribute("{bde76b7a-f2e2-47e2-8bd7-837a1559a7ad}")]
     public class AxLaserPointerTracking
-        : System.Windows.Forms.AxHost
+        : Stubs.AxHost
     {
         /// <summary>
         /// Null until AttachInterfaces succeeds, i.e. until the handle is created; every member
