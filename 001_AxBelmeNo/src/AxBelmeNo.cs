@@ -15,7 +15,7 @@ using VBRUN;
 [System.ComponentModel.DefaultEventAttribute("MouseDownEvent")]
 [System.ComponentModel.DesignTimeVisibleAttribute(true)]
 [System.Windows.Forms.AxHost.ClsidAttribute("{6c09102b-bb86-11d1-a87f-fca10fdb3241}")]
-public class AxTransImg : System.Windows.Forms.AxHost
+public class AxTransImg : Stubs.AxHost
 {
 /// <summary>
 /// Stays null until AttachInterfaces succeeds; each member checks it and throws

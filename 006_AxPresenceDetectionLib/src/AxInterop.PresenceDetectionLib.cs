@@ -13,7 +13,7 @@ namespace AxPresenceDetectionLib {
 
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
     [System.Windows.Forms.AxHost.ClsidAttribute("{6413a551-2209-4c5e-8663-858312639572}")]
-    public class AxPresenceDetection : System.Windows.Forms.AxHost {
+    public class AxPresenceDetection : Stubs.AxHost {
         
         private PresenceDetectionLib._DPresenceDetection ocx;
         

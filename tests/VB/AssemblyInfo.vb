@@ -1,0 +1,2 @@
+' The tests share one process-wide setting, CAMERA_FRAMES, and open forms: they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
