@@ -5,7 +5,7 @@ namespace AxObjectTrackingLib {
     
     [System.Windows.Forms.AxHost.ClsidAttribute("{3b6dd1dd-a143-4c6a-9bd8-b0296161c69c}")]
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
-    public class AxObjectTracking : System.Windows.Forms.AxHost {
+    public class AxObjectTracking : Stubs.AxHost {
         
         /// <summary>
         /// Null until AttachInterfaces succeeds, so every member checks it and throws
