@@ -9,7 +9,7 @@ namespace AxMotionDetectionLib
 	/// must change together.
 	/// </summary>
 	[System.ComponentModel.DesignTimeVisibleAttribute(true), System.Windows.Forms.AxHost.ClsidAttribute("{8749cbf8-4ca0-4b61-847f-85bc4a6c4a6b}")]
-	public class AxMotionDetection : System.Windows.Forms.AxHost
+	public class AxMotionDetection : Stubs.AxHost
 	{
 		/// <summary>
 		/// Stays null until AttachInterfaces succeeds, so every member checks it and throws

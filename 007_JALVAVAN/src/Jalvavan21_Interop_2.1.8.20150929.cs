@@ -253,7 +253,10 @@ namespace JALVAVAN {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(__eventSinkHelper.m_dwCookie);
 						if (count <= 1) {
-							System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+							// A connection point that is no COM object (a stand-in device's) has
+							// no runtime wrapper to release.
+							if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint))
+								System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 							m_ConnectionPoint = null;
 							m_aEventSinkHelpers = null;
 						}
@@ -294,7 +297,10 @@ namespace JALVAVAN {
 						m_aEventSinkHelpers.RemoveAt(index);
 						m_ConnectionPoint.Unadvise(__eventSinkHelper.m_dwCookie);
 						if (count <= 1) {
-							System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
+							// A connection point that is no COM object (a stand-in device's) has
+							// no runtime wrapper to release.
+							if (System.Runtime.InteropServices.Marshal.IsComObject(m_ConnectionPoint))
+								System.Runtime.InteropServices.Marshal.ReleaseComObject(m_ConnectionPoint);
 							m_ConnectionPoint = null;
 							m_aEventSinkHelpers = null;
 						}

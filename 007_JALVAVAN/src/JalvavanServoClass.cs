@@ -13,105 +13,104 @@ namespace JALVAVAN
 	[TypeLibType(2)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanServoEvents\0\0")]
-	[ComImport()]
     public class JalvavanServoClass : JalvavanServo, IJalvavanServo, _IJalvavanServoEvents_Event, IJalvavan
     {
+		/// <summary>
+		/// There is no COM here: the device library's object comes from its ProgId, and its events
+		/// come through the event provider built on it, as the runtime does for a COM class.
+		/// </summary>
+		private readonly object device;
+		private readonly _IJalvavanServoEvents_Event events;
+
+		public JalvavanServoClass()
+		{
+			device = Microsoft.VisualBasic.Interaction.CreateObject("JALVAVAN.JalvavanServo");
+			events = new _IJalvavanServoEvents_EventProvider(device);
+		}
+
 		//
 		// Metadata methods.
 		//
 
-		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32775)]
-		public extern virtual void Open([In] bool Locked, [Optional] [In] int SerialNumber);
+		public virtual void Open([In] bool Locked, [Optional] [In] int SerialNumber) { ((IJalvavanServo)device).Open(Locked, SerialNumber); }
 
 		/// <summary>
-		/// Restricted in the type library; the runtime supplies the body.
+		/// Restricted in the type library.
 		/// </summary>
-		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
 		[TypeLibFunc(1)]
-		extern void IJalvavanServo.OnDetach();
+		public virtual void OnDetach() { ((IJalvavanServo)device).OnDetach(); }
 
 		/// <summary>
 		/// MotorPosition, the indexer of IJalvavanServo; Index selects the motor.
 		/// </summary>
 		[DispId(32752)]
 		[IndexerName("MotorPosition")]
-		public virtual extern double this[[In] int Index]
+		public virtual double this[[In] int Index]
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-			get;
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get { return ((IJalvavanServo)device)[Index]; }
 			[param: In]
-			set;
+			set { ((IJalvavanServo)device)[Index] = value; }
 		}
 
 		//
 		// IJalvavan
 		//
 
-		extern string IJalvavan.DeviceType
+		string IJalvavan.DeviceType
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 			[return: MarshalAs(UnmanagedType.BStr)]
-			get;
+			get { return ((IJalvavan)device).DeviceType; }
 		}
 
-		extern int IJalvavan.SerialNumber
+		int IJalvavan.SerialNumber
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-			get;
+			get { return ((IJalvavan)device).SerialNumber; }
 		}
 
 		/// <summary>
 		/// Tag is marshaled as a VARIANT both ways.
 		/// </summary>
-		extern object IJalvavan.Tag
+		object IJalvavan.Tag
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 			[return: MarshalAs(UnmanagedType.Struct)]
-			get;
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+			get { return ((IJalvavan)device).Tag; }
 			[param: In]
 			[param: MarshalAs(UnmanagedType.Struct)]
-			set;
+			set { ((IJalvavan)device).Tag = value; }
 		}
 
-		extern bool IJalvavan.IsAttached
+		bool IJalvavan.IsAttached
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-			get;
+			get { return ((IJalvavan)device).IsAttached; }
 		}
 
-		extern float IJalvavan.DeviceVersion
+		float IJalvavan.DeviceVersion
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-			get;
+			get { return ((IJalvavan)device).DeviceVersion; }
 		}
 
-		extern string IJalvavan.LibraryVersion
+		string IJalvavan.LibraryVersion
 		{
-			[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 			[return: MarshalAs(UnmanagedType.BStr)]
-			get;
+			get { return ((IJalvavan)device).LibraryVersion; }
 		}
 
 		/// <summary>
 		/// Explicit IJalvavan Open; same parameters as the public DispId 32775 method.
 		/// </summary>
-		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		extern void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber);
+		void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber) { ((IJalvavan)device).Open(Locked, SerialNumber); }
 
-		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[TypeLibFunc(1)]
-		extern void IJalvavan.OnDetach();
+		void IJalvavan.OnDetach() { ((IJalvavan)device).OnDetach(); }
 
 		/// <summary>
-		/// The events of _IJalvavanServoEvents_Event, hooked up through the COM connection point.
-		/// C# allows no method and event of one name in a class, so the OnDetach method above is
-		/// implemented explicitly.
+		/// The events of _IJalvavanServoEvents_Event, hooked up through the connection point by the
+		/// event provider. C# allows no method and event of one name in a class, so the OnDetach
+		/// event is implemented explicitly.
 		/// </summary>
-		public virtual extern event _IJalvavanServoEvents_OnDetachEventHandler OnDetach;
-		public virtual extern event _IJalvavanServoEvents_OnErrorEventHandler OnError;
+		event _IJalvavanServoEvents_OnDetachEventHandler _IJalvavanServoEvents_Event.OnDetach { add { events.OnDetach += value; } remove { events.OnDetach -= value; } }
+		public virtual event _IJalvavanServoEvents_OnErrorEventHandler OnError { add { events.OnError += value; } remove { events.OnError -= value; } }
 	}
 }

@@ -58,7 +58,10 @@ namespace JALVAVAN
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
 							if(iEventSinkCount == 1)
 							{
-								Marshal.ReleaseComObject(m_ConnectionPoint);
+								// A connection point that is no COM object (a stand-in device's) has
+								// no runtime wrapper to release.
+								if(Marshal.IsComObject(m_ConnectionPoint))
+									Marshal.ReleaseComObject(m_ConnectionPoint);
 								m_ConnectionPoint = null;
 								m_aEventSinkHelpers = null;
 							}
@@ -98,7 +101,10 @@ namespace JALVAVAN
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
 							if(iEventSinkCount == 1)
 							{
-								Marshal.ReleaseComObject(m_ConnectionPoint);
+								// A connection point that is no COM object (a stand-in device's) has
+								// no runtime wrapper to release.
+								if(Marshal.IsComObject(m_ConnectionPoint))
+									Marshal.ReleaseComObject(m_ConnectionPoint);
 								m_ConnectionPoint = null;
 								m_aEventSinkHelpers = null;
 							}
@@ -138,7 +144,10 @@ namespace JALVAVAN
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
 							if(iEventSinkCount == 1)
 							{
-								Marshal.ReleaseComObject(m_ConnectionPoint);
+								// A connection point that is no COM object (a stand-in device's) has
+								// no runtime wrapper to release.
+								if(Marshal.IsComObject(m_ConnectionPoint))
+									Marshal.ReleaseComObject(m_ConnectionPoint);
 								m_ConnectionPoint = null;
 								m_aEventSinkHelpers = null;
 							}
