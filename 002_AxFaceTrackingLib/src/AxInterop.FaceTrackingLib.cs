@@ -5,7 +5,7 @@ namespace AxFaceTrackingLib {
     
     [System.Windows.Forms.AxHost.ClsidAttribute("{2f4a2da4-2ad8-443d-b739-8472e31133e0}")]
     [System.ComponentModel.DesignTimeVisibleAttribute(true)]
-    public class AxFaceTracking : System.Windows.Forms.AxHost {
+    public class AxFaceTracking : Stubs.AxHost {
         
         /// <summary>
         /// Null until AttachInterfaces succeeds in casting the hosted control, so every member

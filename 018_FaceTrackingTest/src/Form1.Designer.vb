@@ -56,6 +56,7 @@ Partial Class Form1
         'Timer1
         '
         Me.Timer1.Enabled = True
+        Me.Timer1.SynchronizingObject = Me
         '
         'PictureBox1
         '
