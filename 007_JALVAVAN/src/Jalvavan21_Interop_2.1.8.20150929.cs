@@ -52,7 +52,7 @@ namespace JALVAVAN {
 			try {
 				// Taken before any removal, so it still counts the sink being removed. With count
 				// 1, that sink is the last and the list becomes empty.
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanAdvancedServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					// The null check skips sinks registered for other events. Equals on a delegate
@@ -102,7 +102,7 @@ namespace JALVAVAN {
 		public void remove_OnError(_IJalvavanAdvancedServoEvents_OnErrorEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanAdvancedServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnErrorDelegate) && __eventSinkHelper.m_OnErrorDelegate.Equals(eventHandler)) {
@@ -139,7 +139,7 @@ namespace JALVAVAN {
 		public void remove_OnDetach(_IJalvavanAdvancedServoEvents_OnDetachEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanAdvancedServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnDetachDelegate) && __eventSinkHelper.m_OnDetachDelegate.Equals(eventHandler)) {
@@ -246,7 +246,7 @@ namespace JALVAVAN {
 		public void remove_OnError(_IJalvavanServoEvents_OnErrorEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnErrorDelegate) && __eventSinkHelper.m_OnErrorDelegate.Equals(eventHandler)) {
@@ -290,7 +290,7 @@ namespace JALVAVAN {
 		public void remove_OnDetach(_IJalvavanServoEvents_OnDetachEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanServoEvents_SinkHelper __eventSinkHelper = ((_IJalvavanServoEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnDetachDelegate) && __eventSinkHelper.m_OnDetachDelegate.Equals(eventHandler)) {
@@ -395,7 +395,7 @@ namespace JALVAVAN {
 		public void remove_OnTag(_IJalvavanRFIDEvents_OnTagEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = ((_IJalvavanRFIDEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnTagDelegate) && __eventSinkHelper.m_OnTagDelegate.Equals(eventHandler)) {
@@ -434,7 +434,7 @@ namespace JALVAVAN {
 		public void remove_OnError(_IJalvavanRFIDEvents_OnErrorEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = ((_IJalvavanRFIDEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnErrorDelegate) && __eventSinkHelper.m_OnErrorDelegate.Equals(eventHandler)) {
@@ -471,7 +471,7 @@ namespace JALVAVAN {
 		public void remove_OnDetach(_IJalvavanRFIDEvents_OnDetachEventHandler eventHandler) {
 			System.Threading.Monitor.Enter(this);
 			try {
-				System.Int32 count = m_aEventSinkHelpers.Count;
+				System.Int32 count = (null == m_aEventSinkHelpers) ? 0 : m_aEventSinkHelpers.Count;
 				for (System.Int32 index = 0; index < count; index = (index + 1)) {
 					_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = ((_IJalvavanRFIDEvents_SinkHelper) (m_aEventSinkHelpers[index]));
 					if ((null != __eventSinkHelper.m_OnDetachDelegate) && __eventSinkHelper.m_OnDetachDelegate.Equals(eventHandler)) {

@@ -9,7 +9,8 @@ namespace CSharpTests
 	public class JalvavanEventTests
 	{
 		/// <summary>A servo event reaches the handlers added, not one removed; removing the last
-		/// handler releases the connection point, and the next one added connects again.</summary>
+		/// handler releases the connection point, and the next one added connects again. Removing
+		/// a handler while none is connected does nothing.</summary>
 		[Fact]
 		public void ServoEventReachesHandlersAdded()
 		{
@@ -19,6 +20,7 @@ namespace CSharpTests
 			var events = (_IJalvavanServoEvents_Event)servo;
 			int first = 0, second = 0;
 			_IJalvavanServoEvents_OnDetachEventHandler one = () => first++, two = () => second++;
+			events.OnDetach -= one;
 			events.OnDetach += one;
 			events.OnDetach += two;
 			events.OnDetach -= one;
