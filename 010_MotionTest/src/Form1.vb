@@ -48,6 +48,8 @@ Public Class Form1
 
         Public Const SND_ASYNC = &H1
 
+        Public Const SND_NOSTOP = &H10
+
         Public Const SND_FILENAME = &H20000
 
         Public Const SND_RESOURCE = &H40004
@@ -56,8 +58,9 @@ Public Class Form1
           ByVal hmod As Integer, ByVal flags As Integer) As Integer
 
         Public Sub PlaySoundFile(ByVal filename As String)
-            ' Async, so the form's thread, which runs the timer, does not wait for the sound.
-            PlaySound(filename, 0, SND_FILENAME Or SND_ASYNC)
+            ' Async, so the form's thread, which runs the timer, does not wait for the sound; NoStop, so
+            ' a sound still playing is not cut off and started again by the next tick.
+            PlaySound(filename, 0, SND_FILENAME Or SND_ASYNC Or SND_NOSTOP)
         End Sub
     End Class
 
