@@ -7,10 +7,11 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Capture stops before the form disposes Laser.
+    ''' Capture and the timer stop before the form disposes Laser.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Laser.StopCapture()
+        Timer1.Stop()
     End Sub
 
     ''' <summary>

@@ -121,7 +121,7 @@ Partial Class Form1
 		'
 		'Timer1
 		'
-		Me.Timer1.Enabled = True
+		Me.Timer1.Enabled = False
 		Me.Timer1.SynchronizingObject = Me
 		'
 		'Label5

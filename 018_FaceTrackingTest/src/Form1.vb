@@ -49,5 +49,6 @@ Public Class Form1
 
     Private Sub Form1_Closing(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ft.StopCapture()
+        Timer1.Stop()
     End Sub
 End Class
