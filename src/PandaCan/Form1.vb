@@ -57,7 +57,7 @@ Partial Public Class Form1
     Private WithEvents JalvavanManager As JalvavanManager
 
 
-    Private Sub Form1_Closed(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         ' Park the servo before Open(False, 0) closes the device.
         Servo.MotorPosition(0) = 130
         Me.MotionDetect.StopCapture()
