@@ -178,7 +178,7 @@ namespace AxPresenceDetectionLib {
                 this.eventMulticaster = new AxPresenceDetectionEventMulticaster(this);
                 this.cookie = new System.Windows.Forms.AxHost.ConnectionPointCookie(this.ocx, this.eventMulticaster, typeof(PresenceDetectionLib._DPresenceDetectionEvents));
             }
-            catch (System.Exception ex) {
+            catch (System.Exception) {
             }
         }
         
@@ -186,7 +186,7 @@ namespace AxPresenceDetectionLib {
             try {
                 this.cookie.Disconnect();
             }
-            catch (System.Exception ex) {
+            catch (System.Exception) {
             }
         }
         
@@ -194,7 +194,7 @@ namespace AxPresenceDetectionLib {
             try {
                 this.ocx = ((PresenceDetectionLib._DPresenceDetection)(this.GetOcx()));
             }
-            catch (System.Exception ex) {
+            catch (System.Exception) {
             }
         }
     }
