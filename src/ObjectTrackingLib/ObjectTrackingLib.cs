@@ -50,7 +50,7 @@ namespace ObjectTrackingLib
             // Asks the component for the connection point of that event interface. A failure
             // HRESULT here surfaces as an exception.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref g_IID__DObjectTrackingEvents, out pCP);
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             // Each lookup starts a new, empty sink list.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
