@@ -8,7 +8,7 @@ namespace PresenceDetectionLib {
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("PresenceDetectionLib._DPresenceDetectionEvents\0\0")]
     [System.Runtime.InteropServices.GuidAttribute("6413A551-2209-4C5E-8663-858312639572")]
     [System.Runtime.InteropServices.ComImportAttribute()]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(34)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     public class PresenceDetectionClass : _DPresenceDetection, PresenceDetection, _DPresenceDetectionEvents_Event {
         /// <summary>
         /// -552 is the standard dispatch ID for an ActiveX about box.
@@ -57,7 +57,7 @@ namespace PresenceDetectionLib {
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.GuidAttribute("B459C1B6-651A-4975-843A-3C3D21AE05FD")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4096)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface _DPresenceDetection {
         /// <summary>
         /// This is a dispatch-only interface, so calls go through IDispatch by these DispIds, not
@@ -107,12 +107,12 @@ namespace PresenceDetectionLib {
     [System.Runtime.InteropServices.ComImportAttribute()]
     [System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     [System.Runtime.InteropServices.GuidAttribute("C4C72E0A-EA1A-48FA-867A-8F05517B7994")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4112)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface _DPresenceDetectionEvents {
     }
     
     [System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(_DPresenceDetectionEvents), typeof(_DPresenceDetectionEvents_EventProvider))]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(16)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisibleAttribute(false)]
     public interface _DPresenceDetectionEvents_Event {
     }
