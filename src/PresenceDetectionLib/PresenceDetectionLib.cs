@@ -150,14 +150,14 @@ namespace PresenceDetectionLib {
         private System.Collections.ArrayList m_aEventSinkHelpers;
         private System.Runtime.InteropServices.UCOMIConnectionPoint m_ConnectionPoint;
         private void Init() {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tempConnectionPoint = null;
+            System.Runtime.InteropServices.UCOMIConnectionPoint connectionPoint = null;
             // The event interface's IID is built from these 16 raw bytes, and FindConnectionPoint
             // looks up that interface on the container.
-            System.Guid tempGUID = new System.Guid(new byte[] { 10, 46, 199, 196, 26, 234, 250, 72, 134, 122, 143, 5, 81, 123, 121, 148 });
+            System.Guid eventInterfaceId = new System.Guid(new byte[] { 10, 46, 199, 196, 26, 234, 250, 72, 134, 122, 143, 5, 81, 123, 121, 148 });
             // A failed lookup throws here. Neither field below is set then, so m_ConnectionPoint
             // and the sink list stay null.
-            m_ConnectionPointContainer.FindConnectionPoint(ref tempGUID, out tempConnectionPoint);
-            m_ConnectionPoint = tempConnectionPoint;
+            m_ConnectionPointContainer.FindConnectionPoint(ref eventInterfaceId, out connectionPoint);
+            m_ConnectionPoint = connectionPoint;
             // The sink list is created only here, so it stays null until Init runs.
             m_aEventSinkHelpers = new System.Collections.ArrayList();
         }
