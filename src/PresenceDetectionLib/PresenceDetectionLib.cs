@@ -127,7 +127,7 @@ namespace PresenceDetectionLib {
     }
     
     /// <summary>
-    ///Helper class containing __DPresenceDetectionEvents  event sink helper
+    ///Helper class containing _DPresenceDetectionEvents event sink helper
     ///</summary>
     [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     internal sealed class _DPresenceDetectionEvents_SinkHelper : _DPresenceDetectionEvents {
@@ -143,7 +143,7 @@ namespace PresenceDetectionLib {
     }
     
     /// <summary>
-    ///Event Provider class for __DPresenceDetectionEvents 
+    ///Event Provider class for _DPresenceDetectionEvents
     ///</summary>
     internal sealed partial class _DPresenceDetectionEvents_EventProvider : _DPresenceDetectionEvents_Event, System.IDisposable {
         private System.Runtime.InteropServices.UCOMIConnectionPointContainer m_ConnectionPointContainer;
