@@ -1,0 +1,183 @@
+namespace BelmeNo {
+    using System;
+    using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices;
+    
+    
+    /// <summary>
+    /// Sink object that COM calls back on; it implements __TransImg so the control's events reach
+    /// managed delegates. ClassInterface None keeps COM from exposing an extra class interface
+    /// beside the sink interface.
+    /// </summary>
+    [ClassInterface(ClassInterfaceType.None)]
+    internal sealed class __TransImg_SinkHelper : __TransImg {
+        
+        /// <summary>
+        ///The KeyPressDelegate is the event handler for the KeyPress event.
+        /// </summary>
+        public __TransImg_KeyPressEventHandler m_KeyPressDelegate;
+        
+        /// <summary>
+        ///The KeyDownDelegate is the event handler for the KeyDown event.
+        /// </summary>
+        public __TransImg_KeyDownEventHandler m_KeyDownDelegate;
+        
+        /// <summary>
+        ///The KeyUpDelegate is the event handler for the KeyUp event.
+        /// </summary>
+        public __TransImg_KeyUpEventHandler m_KeyUpDelegate;
+        
+        /// <summary>
+        ///The ResizeDelegate is the event handler for the Resize event.
+        /// </summary>
+        public __TransImg_ResizeEventHandler m_ResizeDelegate;
+        
+        /// <summary>
+        ///The RightClickDelegate is the event handler for the RightClick event.
+        /// </summary>
+        public __TransImg_RightClickEventHandler m_RightClickDelegate;
+        
+        /// <summary>
+        ///The DblClickDelegate is the event handler for the DblClick event.
+        /// </summary>
+        public __TransImg_DblClickEventHandler m_DblClickDelegate;
+        
+        /// <summary>
+        ///The ClickDelegate is the event handler for the Click event.
+        /// </summary>
+        public __TransImg_ClickEventHandler m_ClickDelegate;
+        
+        /// <summary>
+        ///The MouseUpDelegate is the event handler for the MouseUp event.
+        /// </summary>
+        public __TransImg_MouseUpEventHandler m_MouseUpDelegate;
+        
+        /// <summary>
+        ///The MouseMoveDelegate is the event handler for the MouseMove event.
+        /// </summary>
+        public __TransImg_MouseMoveEventHandler m_MouseMoveDelegate;
+        
+        /// <summary>
+        ///The MouseDownDelegate is the event handler for the MouseDown event.
+        /// </summary>
+        public __TransImg_MouseDownEventHandler m_MouseDownDelegate;
+        
+        /// <summary>
+        ///The m_dwCookie variable stores the connection cookie for the connection point.
+        /// </summary>
+        public int m_dwCookie;
+        
+        /// <summary>
+        ///The 1st member of the VTable.
+        /// </summary>
+        public void KeyPress(short a) {
+            // A null delegate means no managed handler is attached; the event is ignored rather
+            // than raising NullReferenceException inside the COM callback.
+            if ((this.m_KeyPressDelegate != null)) {
+                this.m_KeyPressDelegate(a);
+            }
+        }
+        
+        /// <summary>
+        ///The 2nd member of the VTable.
+        /// </summary>
+        public void KeyDown(short a, short b) {
+            if ((this.m_KeyDownDelegate != null)) {
+                this.m_KeyDownDelegate(a, b);
+            }
+        }
+        
+        /// <summary>
+        ///The 3rd member of the VTable.
+        /// </summary>
+        public void KeyUp(short a, short b) {
+            if ((this.m_KeyUpDelegate != null)) {
+                this.m_KeyUpDelegate(a, b);
+            }
+        }
+        
+        /// <summary>
+        ///The 4th member of the VTable.
+        /// </summary>
+        public void Resize(int a, int b) {
+            // The two ints go to the handler exactly as the control sent them.
+            if ((this.m_ResizeDelegate != null)) {
+                this.m_ResizeDelegate(a, b);
+            }
+        }
+        
+        /// <summary>
+        ///The 5th member of the VTable.
+        /// </summary>
+        public void RightClick() {
+            if ((this.m_RightClickDelegate != null)) {
+                this.m_RightClickDelegate();
+            }
+        }
+        
+        /// <summary>
+        ///The 6th member of the VTable.
+        /// </summary>
+        public void DblClick() {
+            if ((this.m_DblClickDelegate != null)) {
+                this.m_DblClickDelegate();
+            }
+        }
+        
+        /// <summary>
+        ///The 7th member of the VTable.
+        /// </summary>
+        public void Click() {
+            if ((this.m_ClickDelegate != null)) {
+                this.m_ClickDelegate();
+            }
+        }
+        
+        /// <summary>
+        ///The 8th member of the VTable.
+        /// </summary>
+        public void MouseUp(short a, short b, float c, float d) {
+            // Both shorts are passed on unchanged, as are both floats for the position, with no
+            // conversion here.
+            if ((this.m_MouseUpDelegate != null)) {
+                this.m_MouseUpDelegate(a, b, c, d);
+            }
+        }
+        
+        /// <summary>
+        ///The 9th member of the VTable.
+        /// </summary>
+        public void MouseMove(short a, short b, float c, float d) {
+            if ((this.m_MouseMoveDelegate != null)) {
+                this.m_MouseMoveDelegate(a, b, c, d);
+            }
+        }
+        
+        /// <summary>
+        ///The 10th member of the VTable.
+        /// </summary>
+        public void MouseDown(short a, short b, float c, float d) {
+            if ((this.m_MouseDownDelegate != null)) {
+                this.m_MouseDownDelegate(a, b, c, d);
+            }
+        }
+        
+        /// <summary>
+        /// Cookie zero means no connection point is registered yet; every delegate starts null so
+        /// events arriving before a handler is attached are dropped.
+        /// </summary>
+        internal __TransImg_SinkHelper() {
+            this.m_dwCookie = 0;
+            this.m_KeyPressDelegate = null;
+            this.m_KeyDownDelegate = null;
+            this.m_KeyUpDelegate = null;
+            this.m_ResizeDelegate = null;
+            this.m_RightClickDelegate = null;
+            this.m_DblClickDelegate = null;
+            this.m_ClickDelegate = null;
+            this.m_MouseUpDelegate = null;
+            this.m_MouseMoveDelegate = null;
+            this.m_MouseDownDelegate = null;
+        }
+    }
+}
