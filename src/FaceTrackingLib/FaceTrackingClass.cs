@@ -9,8 +9,8 @@ namespace FaceTrackingLib
     /// Source interface names are null-separated and end with a double null. This one names the
     /// event interface that backs the class's events.
     /// </summary>
-    [ClassInterface((short)0)]
-    [TypeLibType((short)34)]
+    [ClassInterface(ClassInterfaceType.None)]
+    [TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
     [ComSourceInterfaces("FaceTrackingLib._DFaceTrackingEvents\0\0")]
     [Guid("2F4A2DA4-2AD8-443D-B739-8472E31133E0")]
     [ComImport]

@@ -5,10 +5,10 @@ namespace FaceTrackingLib
     using System.Runtime.InteropServices;
 
     /// <summary>
-    /// InterfaceType 2 means dispatch-only: calls go through IDispatch by DispId, so these IDs must
+    /// InterfaceIsIDispatch means dispatch-only: calls go through IDispatch by DispId, so these IDs must
     /// match the control's, whatever the declaration order.
     /// </summary>
-    [ComImport, Guid("503E05D9-EAC6-478A-85D3-5268F4744970"), InterfaceType((short)2), TypeLibType((short)0x1000)]
+    [ComImport, Guid("503E05D9-EAC6-478A-85D3-5268F4744970"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FDispatchable)]
     public interface _DFaceTracking
     {
         [MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall), DispId(-552)]

@@ -5,7 +5,7 @@ namespace FaceTrackingLib
     /// <summary>
     /// The control's event source interface; it declares no events.
     /// </summary>
-    [ComImport, Guid("184101A4-1A9B-4F1F-BE74-5D3359BDEA06"), InterfaceType((short)2), TypeLibType((short)0x1010)]
+    [ComImport, Guid("184101A4-1A9B-4F1F-BE74-5D3359BDEA06"), InterfaceType(ComInterfaceType.InterfaceIsIDispatch), TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FDispatchable)]
     public interface _DFaceTrackingEvents
     {
     }

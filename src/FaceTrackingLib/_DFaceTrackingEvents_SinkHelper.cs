@@ -3,7 +3,7 @@ namespace FaceTrackingLib
     using System.Runtime.InteropServices;
 
     /// <summary>Helper class that handles incoming event notifications from connection points.</summary>
-    [ClassInterface((short)0)]
+    [ClassInterface(ClassInterfaceType.None)]
     internal sealed class _DFaceTrackingEvents_SinkHelper : _DFaceTrackingEvents
     {
         /// <summary>
