@@ -68,46 +68,46 @@ namespace BelmeNo {
         public int m_dwCookie;
         
         /// <summary>
-        ///The 1st member of the VTable.
+        ///The KeyPress event of __TransImg, DispId 10.
         /// </summary>
-        public void KeyPress(short a) {
+        public void KeyPress(short keyAscii) {
             // A null delegate means no managed handler is attached; the event is ignored rather
             // than raising NullReferenceException inside the COM callback.
             if ((this.m_KeyPressDelegate != null)) {
-                this.m_KeyPressDelegate(a);
+                this.m_KeyPressDelegate(keyAscii);
             }
         }
         
         /// <summary>
-        ///The 2nd member of the VTable.
+        ///The KeyDown event of __TransImg, DispId 9.
         /// </summary>
-        public void KeyDown(short a, short b) {
+        public void KeyDown(short keyCode, short shift) {
             if ((this.m_KeyDownDelegate != null)) {
-                this.m_KeyDownDelegate(a, b);
+                this.m_KeyDownDelegate(keyCode, shift);
             }
         }
         
         /// <summary>
-        ///The 3rd member of the VTable.
+        ///The KeyUp event of __TransImg, DispId 8.
         /// </summary>
-        public void KeyUp(short a, short b) {
+        public void KeyUp(short keyCode, short shift) {
             if ((this.m_KeyUpDelegate != null)) {
-                this.m_KeyUpDelegate(a, b);
+                this.m_KeyUpDelegate(keyCode, shift);
             }
         }
         
         /// <summary>
-        ///The 4th member of the VTable.
+        ///The Resize event of __TransImg, DispId 7.
         /// </summary>
-        public void Resize(int a, int b) {
+        public void Resize(int width, int height) {
             // The two ints go to the handler exactly as the control sent them.
             if ((this.m_ResizeDelegate != null)) {
-                this.m_ResizeDelegate(a, b);
+                this.m_ResizeDelegate(width, height);
             }
         }
         
         /// <summary>
-        ///The 5th member of the VTable.
+        ///The RightClick event of __TransImg, DispId 6.
         /// </summary>
         public void RightClick() {
             if ((this.m_RightClickDelegate != null)) {
@@ -116,7 +116,7 @@ namespace BelmeNo {
         }
         
         /// <summary>
-        ///The 6th member of the VTable.
+        ///The DblClick event of __TransImg, DispId 5.
         /// </summary>
         public void DblClick() {
             if ((this.m_DblClickDelegate != null)) {
@@ -125,7 +125,7 @@ namespace BelmeNo {
         }
         
         /// <summary>
-        ///The 7th member of the VTable.
+        ///The Click event of __TransImg, DispId 4.
         /// </summary>
         public void Click() {
             if ((this.m_ClickDelegate != null)) {
@@ -134,31 +134,31 @@ namespace BelmeNo {
         }
         
         /// <summary>
-        ///The 8th member of the VTable.
+        ///The MouseUp event of __TransImg, DispId 3.
         /// </summary>
-        public void MouseUp(short a, short b, float c, float d) {
+        public void MouseUp(short button, short shift, float x, float y) {
             // Both shorts are passed on unchanged, as are both floats for the position, with no
             // conversion here.
             if ((this.m_MouseUpDelegate != null)) {
-                this.m_MouseUpDelegate(a, b, c, d);
+                this.m_MouseUpDelegate(button, shift, x, y);
             }
         }
         
         /// <summary>
-        ///The 9th member of the VTable.
+        ///The MouseMove event of __TransImg, DispId 2.
         /// </summary>
-        public void MouseMove(short a, short b, float c, float d) {
+        public void MouseMove(short button, short shift, float x, float y) {
             if ((this.m_MouseMoveDelegate != null)) {
-                this.m_MouseMoveDelegate(a, b, c, d);
+                this.m_MouseMoveDelegate(button, shift, x, y);
             }
         }
         
         /// <summary>
-        ///The 10th member of the VTable.
+        ///The MouseDown event of __TransImg, DispId 1.
         /// </summary>
-        public void MouseDown(short a, short b, float c, float d) {
+        public void MouseDown(short button, short shift, float x, float y) {
             if ((this.m_MouseDownDelegate != null)) {
-                this.m_MouseDownDelegate(a, b, c, d);
+                this.m_MouseDownDelegate(button, shift, x, y);
             }
         }
         
