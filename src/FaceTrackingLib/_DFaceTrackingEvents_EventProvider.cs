@@ -21,7 +21,7 @@ namespace FaceTrackingLib
                 0xa4, 1, 0x41, 0x18, 0x9b, 0x1a, 0x1f, 0x4f, 190, 0x74, 0x5d, 0x33, 0x59, 0xbd, 0xea, 6
              });
             this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out point);
-            this.m_ConnectionPoint = (UCOMIConnectionPoint)point;
+            this.m_ConnectionPoint = point;
             this.m_aEventSinkHelpers = new ArrayList();
         }
 

@@ -42,7 +42,7 @@ namespace LaserPointerTrackingLib {
             // exposes no connection point for it, the call fails.
             Guid tmp = new Guid("C931C70B-1D70-49BE-81B2-01DE9B169673");
             this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
-            this.m_ConnectionPoint = ((UCOMIConnectionPoint)(pCP));
+            this.m_ConnectionPoint = pCP;
             this.m_aEventSinkHelpers = new ArrayList();
         }
         

@@ -144,7 +144,7 @@ namespace MotionDetectionLib
 
 			// Set interface pointer to connection point.
 
-			m_ConnectionPoint = (UCOMIConnectionPoint)pConnPoint;
+			m_ConnectionPoint = pConnPoint;
 
 
 
