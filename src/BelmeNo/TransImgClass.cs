@@ -9,8 +9,8 @@ namespace BelmeNo {
     /// list, so removing it breaks event connection to __TransImg_Event.
     /// </summary>
     [ComSourceInterfaces("BelmeNo.__TransImg\0\0")]
-    [TypeLibType(((short)(32)))]
-    [ClassInterface(((short)(0)))]
+    [TypeLibType(TypeLibTypeFlags.FControl)]
+    [ClassInterface(ClassInterfaceType.None)]
     [Guid("6C09102B-BB86-11D1-A87F-FCA10FDB3241")]
     [ComImport()]
     public class TransImgClass : _TransImg, TransImg, __TransImg_Event {
@@ -53,12 +53,12 @@ namespace BelmeNo {
         
         /// <summary>
         /// The DispIds must match the control's type library; a changed value calls a different
-        /// method or fails at run time. TypeLibFunc 64 marks this member hidden in the type
-        /// library.
+        /// method or fails at run time. TypeLibFuncFlags.FHidden marks this member hidden in the
+        /// type library.
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         [DispId(0x60030019)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: MarshalAs(UnmanagedType.BStr)]
         public virtual extern string VBVersion();
         

@@ -5,11 +5,11 @@ namespace BelmeNo
     
     /// <summary>
     /// A cast to this interface asks the object for this GUID and throws InvalidCastException if
-    /// the object does not answer to it. TypeLibType 16 is TypeLibTypeFlags.FHidden.
+    /// the object does not answer to it.
     /// </summary>
     [ComImport()]
     [Guid("F6D2C2B6-D310-11D1-A87F-B73FA4FB5E69")]
-    [TypeLibType(((short)(16)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface TransImg___v2
     {        
         /// <summary>
@@ -109,10 +109,10 @@ namespace BelmeNo
         string URLMouseIcon { [DispId(1745027094)] [return: MarshalAs(UnmanagedType.BStr)] get; [DispId(1745027094)] [param: In()] [param: MarshalAs(UnmanagedType.BStr)] set; }
         
         /// <summary>
-        /// TypeLibFunc 64 is TypeLibFuncFlags.FHidden. It hides the method from type-library
-        /// browsers, but it stays callable through this slot.
+        /// TypeLibFuncFlags.FHidden hides the method from type-library browsers, but it stays
+        /// callable through this slot.
         /// </summary>
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [DispId(1610809369)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string VBVersion();
@@ -125,7 +125,7 @@ namespace BelmeNo
     /// </summary>
     [ComImport()]
     [Guid("ADFF7529-D31C-11D1-A87F-B73FA4FB5E69")]
-    [TypeLibType(((short)(16)))]
+    [TypeLibType(TypeLibTypeFlags.FHidden)]
     public interface TransImg___v3
     {
         /// <summary>
@@ -216,7 +216,7 @@ namespace BelmeNo
         /// and the slot position are what count.
         /// </summary>
         [DispId(1610809369)]
-        [TypeLibFunc(((short)(64)))]
+        [TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string VBVersion();
     }
