@@ -40,8 +40,8 @@ namespace LaserPointerTrackingLib {
             UCOMIConnectionPoint pCP = null;
             // FindConnectionPoint looks up the outgoing interface by this IID. If the control
             // exposes no connection point for it, the call fails.
-            Guid tmp = new Guid("C931C70B-1D70-49BE-81B2-01DE9B169673");
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp, out pCP);
+            Guid riid = new Guid("C931C70B-1D70-49BE-81B2-01DE9B169673");
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref riid, out pCP);
             this.m_ConnectionPoint = pCP;
             this.m_aEventSinkHelpers = new ArrayList();
         }

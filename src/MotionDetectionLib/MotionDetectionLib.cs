@@ -128,17 +128,17 @@ namespace MotionDetectionLib
 		void Init()
 		{
 
-			// Get connection point corresponding to IID in连接点容器.
+			// Get connection point corresponding to IID in the connection point container.
 			UCOMIConnectionPoint pConnPoint = null;
 
-			Guid GuidConst;
+			Guid riid;
 			// This IID selects which connection point the container returns. It is passed by ref
 			// because FindConnectionPoint takes it that way.
-			GuidConst = new Guid(new Byte[] { 79, 20, 39, 57, 189, 227, 84, 73, 147, 181, 102, 188, 131, 127, 127, 21 });
+			riid = new Guid(new Byte[] { 79, 20, 39, 57, 189, 227, 84, 73, 147, 181, 102, 188, 131, 127, 127, 21 });
 
 			// A failed HRESULT here surfaces as an exception, so an object without this connection
 			// point stops Init before any field is set.
-			m_ConnectionPointContainer.FindConnectionPoint(ref GuidConst, out pConnPoint);
+			m_ConnectionPointContainer.FindConnectionPoint(ref riid, out pConnPoint);
 
 
 
