@@ -76,7 +76,7 @@ throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CtlBackColor
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CtlBackColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
-}ocx.BackColor = (uint)(System.Windows.Forms.AxHost.GetOleColorFromColor(value)); }
+}ocx.BackColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value); }
 }
 
 [System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)]
@@ -90,7 +90,7 @@ throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BorderStyle"
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("BorderStyle", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
-}ocx.BorderStyle = ((BelmeNo.eBorderStyle)(value)); }
+}ocx.BorderStyle = value; }
 }
 
 [System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)]
@@ -137,7 +137,7 @@ throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MaskColor", 
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MaskColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
-}ocx.MaskColor = (uint)(System.Windows.Forms.AxHost.GetOleColorFromColor(value)); }
+}ocx.MaskColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value); }
 }
 
 /// <summary>
@@ -152,7 +152,7 @@ public virtual System.Drawing.Image MouseIcon
 get { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseIcon", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
-}return ((System.Drawing.Image)(System.Windows.Forms.AxHost.GetPictureFromIPicture(ocx.MouseIcon))); }
+}return System.Windows.Forms.AxHost.GetPictureFromIPicture(ocx.MouseIcon); }
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("MouseIcon", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
@@ -184,7 +184,7 @@ public virtual System.Drawing.Image Picture
 get { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Picture", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
-}return ((System.Drawing.Image)(System.Windows.Forms.AxHost.GetPictureFromIPicture(ocx.Picture))); }
+}return System.Windows.Forms.AxHost.GetPictureFromIPicture(ocx.Picture); }
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("Picture", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
@@ -245,7 +245,7 @@ throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckColor",
 set { if ((ocx == null))
 {
 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CheckColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
-}ocx.CheckColor = (uint)(System.Windows.Forms.AxHost.GetOleColorFromColor(value)); }
+}ocx.CheckColor = System.Windows.Forms.AxHost.GetOleColorFromColor(value); }
 }
 
 [System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)]
