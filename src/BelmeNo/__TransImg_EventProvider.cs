@@ -66,8 +66,8 @@ namespace BelmeNo
 				for (int i = 0; i < m_aEventSinkHelpers.Count; i++)
 				{
 					__TransImg_SinkHelper helper = (__TransImg_SinkHelper)m_aEventSinkHelpers[i];
-					Delegate d = getDelegate(helper);
-					if (d != null && d.Equals(value))
+					Delegate handler = getDelegate(helper);
+					if (handler != null && handler.Equals(value))
 					{
 						m_aEventSinkHelpers.RemoveAt(i);
 						m_ConnectionPoint.Unadvise(helper.m_dwCookie);
