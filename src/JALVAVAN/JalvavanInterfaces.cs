@@ -252,4 +252,185 @@ namespace JALVAVAN
         [DispId(0x7ff0), IndexerName("MotorPosition")]
         double this[[In] int Index] { [DispId(0x7ff0), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [DispId(0x7ff0), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: In] set; }
     }
+
+    /// <summary>
+    /// Interface IJalvavanStepper
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-00000000000F")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IJalvavanStepper : IJalvavan
+    {
+        
+        /// <summary>
+        /// IJalvavanStepper.Open
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
+        
+        /// <summary>
+        /// IJalvavanStepper.OnDetach
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        void OnDetach();
+        
+        /// <summary>
+        /// IJalvavanStepper.Acceleration
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        int get_Acceleration([System.Runtime.InteropServices.In()] int Index);
+        
+        /// <summary>
+        /// IJalvavanStepper.Acceleration
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        void set_Acceleration([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
+        
+        /// <summary>
+        /// IJalvavanStepper.MotorSpeed
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        int get_MotorSpeed([System.Runtime.InteropServices.In()] int Index);
+        
+        /// <summary>
+        /// IJalvavanStepper.MotorSpeed
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        void set_MotorSpeed([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
+        
+        /// <summary>
+        /// IJalvavanStepper.Torque
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        int get_Torque([System.Runtime.InteropServices.In()] int Index);
+        
+        /// <summary>
+        /// IJalvavanStepper.Torque
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        void set_Torque([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
+        
+        /// <summary>
+        /// IJalvavanStepper.InputState
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32758)))]
+        bool get_InputState([System.Runtime.InteropServices.In()] int Index);
+    }
+    
+    /// <summary>
+    /// Interface IJalvavanTemperatureSensor
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000010")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IJalvavanTemperatureSensor : IJalvavan
+    {
+        
+        /// <summary>
+        /// IJalvavanTemperatureSensor.Open
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
+        
+        /// <summary>
+        /// IJalvavanTemperatureSensor.OnDetach
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        void OnDetach();
+        
+        /// <summary>
+        /// IJalvavanTemperatureSensor.Temperature
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32755)))]
+        double get_Temperature([System.Runtime.InteropServices.In()] int Index);
+    }
+    
+    /// <summary>
+    /// Interface IJalvavanTextLCD
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-00000000000A")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IJalvavanTextLCD : IJalvavan
+    {
+        
+        /// <summary>
+        /// IJalvavanTextLCD.Open
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
+        
+        /// <summary>
+        /// IJalvavanTextLCD.OnDetach
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        void OnDetach();
+    }
+    
+    /// <summary>
+    /// Interface IJalvavanTextLED
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000012")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IJalvavanTextLED : IJalvavan
+    {
+        
+        /// <summary>
+        /// IJalvavanTextLED.Open
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
+        
+        /// <summary>
+        /// IJalvavanTextLED.OnDetach
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        void OnDetach();
+    }
+    
+    /// <summary>
+    /// Interface IJalvavanWeightSensor
+    /// </summary>
+    [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000008")]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.ComImportAttribute()]
+    public interface IJalvavanWeightSensor : IJalvavan
+    {
+        
+        /// <summary>
+        /// IJalvavanWeightSensor.Open
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
+        
+        /// <summary>
+        /// IJalvavanWeightSensor.OnDetach
+        /// </summary>
+        [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        void OnDetach();
+    }
 }
