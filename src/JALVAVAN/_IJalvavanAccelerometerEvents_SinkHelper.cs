@@ -19,16 +19,16 @@ namespace JALVAVAN
         /// <summary>
         /// The int and double are passed on unchanged, with no range check or conversion here.
         /// </summary>
-        public void OnAccelerationChange(int a, double b)
+        public void OnAccelerationChange(int Index, double Acceleration)
         {
             if (m_OnAccelerationChangeDelegate != null)
-                m_OnAccelerationChangeDelegate(a, b);
+                m_OnAccelerationChangeDelegate(Index, Acceleration);
         }
 
-        public void OnError(string a, int b)
+        public void OnError(string Description, int SCODE)
         {
             if (m_OnErrorDelegate != null)
-                m_OnErrorDelegate(a, b);
+                m_OnErrorDelegate(Description, SCODE);
         }
 
         public void OnDetach()

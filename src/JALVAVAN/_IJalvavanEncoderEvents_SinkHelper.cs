@@ -22,27 +22,27 @@ using System.Runtime.InteropServices;
         /// </summary>
         public int m_dwCookie;
         
-        public void OnPositionChange(int a, int b, int c) {
+        public void OnPositionChange(int Index, int Time, int EncoderDisplacement) {
             // A local copy of the delegate keeps the null check and the call consistent if
             // handlers change concurrently.
             _IJalvavanEncoderEvents_OnPositionChangeEventHandler handler = this.m_OnPositionChangeDelegate;
             if ((handler != null)) {
-                handler(a, b, c);
+                handler(Index, Time, EncoderDisplacement);
             }
         }
         
-        public void OnInputChange(int a, bool b) {
+        public void OnInputChange(int Index, bool NewState) {
             // Input changes carry a bool state; with no handler registered the event is dropped.
             _IJalvavanEncoderEvents_OnInputChangeEventHandler handler = this.m_OnInputChangeDelegate;
             if ((handler != null)) {
-                handler(a, b);
+                handler(Index, NewState);
             }
         }
         
-        public void OnError(string a, int b) {
+        public void OnError(string Description, int SCODE) {
             _IJalvavanEncoderEvents_OnErrorEventHandler handler = this.m_OnErrorDelegate;
             if ((handler != null)) {
-                handler(a, b);
+                handler(Description, SCODE);
             }
         }
         

@@ -17,22 +17,22 @@ namespace JALVAVAN
             m_OnDetachDelegate = null;
         }
 
-        public void OnHumidityChange(int a)
+        public void OnHumidityChange(int Humidity)
         {
             if (m_OnHumidityChangeDelegate != null)
-                m_OnHumidityChangeDelegate(a);
+                m_OnHumidityChangeDelegate(Humidity);
         }
 
-        public void OnTemperatureChange(int a)
+        public void OnTemperatureChange(int Temperature)
         {
             if (m_OnTemperatureChangeDelegate != null)
-                m_OnTemperatureChangeDelegate(a);
+                m_OnTemperatureChangeDelegate(Temperature);
         }
 
-        public void OnError(string a, int b)
+        public void OnError(string Description, int SCODE)
         {
             if (m_OnErrorDelegate != null)
-                m_OnErrorDelegate(a, b);
+                m_OnErrorDelegate(Description, SCODE);
         }
 
         public void OnDetach()

@@ -19,12 +19,12 @@ namespace JALVAVAN {
         /// </summary>
         public int m_dwCookie;
         
-        public void OnError(string a, int b) {
+        public void OnError(string Description, int SCODE) {
             // Read once into a local so a concurrent removal cannot null the delegate after the
             // check.
             _IJalvavanLEDEvents_OnErrorEventHandler handler = this.m_OnErrorDelegate;
             if ((handler != null)) {
-                handler(a, b);
+                handler(Description, SCODE);
             }
         }
         

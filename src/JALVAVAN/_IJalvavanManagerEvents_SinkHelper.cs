@@ -17,24 +17,24 @@ namespace JALVAVAN
             m_OnAttachDelegate = null;
         }
 
-        public void OnError(IJalvavan a, string b, int c)
+        public void OnError(IJalvavan Device, string Description, int SCODE)
         {
             // Every callback checks for null first, so an event with no handler set is dropped
             // silently instead of throwing back into the COM caller.
             if (m_OnErrorDelegate != null)
-                m_OnErrorDelegate(a, b, c);
+                m_OnErrorDelegate(Device, Description, SCODE);
         }
 
-        public void OnDetach(IJalvavan a)
+        public void OnDetach(IJalvavan Device)
         {
             if (m_OnDetachDelegate != null)
-                m_OnDetachDelegate(a);
+                m_OnDetachDelegate(Device);
         }
 
-        public void OnAttach(IJalvavan a)
+        public void OnAttach(IJalvavan Device)
         {
             if (m_OnAttachDelegate != null)
-                m_OnAttachDelegate(a);
+                m_OnAttachDelegate(Device);
         }
 
         public _IJalvavanManagerEvents_OnErrorEventHandler m_OnErrorDelegate;

@@ -26,34 +26,34 @@ using System.Runtime.InteropServices;
         /// </summary>
         public int m_dwCookie;
         
-        public void OnMove(int a, int b, int c) {
+        public void OnMove(int Button, int X, int Y) {
             // Copying the field to a local first means a handler removed on another thread between
             // the null check and the call cannot cause a null dereference.
             _IJalvavanMarmotEvents_OnMoveEventHandler handler = this.m_OnMoveDelegate;
             // With no handler registered the notification is silently dropped, not an error.
             if ((handler != null)) {
-                handler(a, b, c);
+                handler(Button, X, Y);
             }
         }
         
-        public void OnButtonUp(int a, int b, int c) {
+        public void OnButtonUp(int Button, int X, int Y) {
             _IJalvavanMarmotEvents_OnButtonUpEventHandler handler = this.m_OnButtonUpDelegate;
             if ((handler != null)) {
-                handler(a, b, c);
+                handler(Button, X, Y);
             }
         }
         
-        public void OnButtonDown(int a, int b, int c) {
+        public void OnButtonDown(int Button, int X, int Y) {
             _IJalvavanMarmotEvents_OnButtonDownEventHandler handler = this.m_OnButtonDownDelegate;
             if ((handler != null)) {
-                handler(a, b, c);
+                handler(Button, X, Y);
             }
         }
         
-        public void OnError(string a, int b) {
+        public void OnError(string Description, int SCODE) {
             _IJalvavanMarmotEvents_OnErrorEventHandler handler = this.m_OnErrorDelegate;
             if ((handler != null)) {
-                handler(a, b);
+                handler(Description, SCODE);
             }
         }
         

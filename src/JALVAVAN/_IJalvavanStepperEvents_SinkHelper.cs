@@ -7,30 +7,30 @@ namespace JALVAVAN;
 /// </summary>
 [ClassInterface(ClassInterfaceType.None)]
 internal sealed class _IJalvavanStepperEvents_SinkHelper : _IJalvavanStepperEvents {
-    public void OnTorqueChange(int a, int b) {
+    public void OnTorqueChange(int Index, int Torque) {
         if (m_OnTorqueChangeDelegate != null) {
-            m_OnTorqueChangeDelegate(a, b);
+            m_OnTorqueChangeDelegate(Index, Torque);
             return;
         }
     }
 
-    public void OnPositionChange(int a, double b) {
+    public void OnPositionChange(int Index, double Position) {
         if (m_OnPositionChangeDelegate != null) {
-            m_OnPositionChangeDelegate(a, b);
+            m_OnPositionChangeDelegate(Index, Position);
             return;
         }
     }
 
-    public void OnInputChange(int a, bool b) {
+    public void OnInputChange(int Index, bool NewState) {
         if (m_OnInputChangeDelegate != null) {
-            m_OnInputChangeDelegate(a, b);
+            m_OnInputChangeDelegate(Index, NewState);
             return;
         }
     }
 
-    public void OnError(string a, int b) {
+    public void OnError(string Description, int SCODE) {
         if (m_OnErrorDelegate != null) {
-            m_OnErrorDelegate(a, b);
+            m_OnErrorDelegate(Description, SCODE);
             return;
         }
     }

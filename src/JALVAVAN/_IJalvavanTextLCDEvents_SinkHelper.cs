@@ -15,10 +15,10 @@ namespace JALVAVAN
             m_OnDetachDelegate = null;
         }
 
-        public void OnError(string a, int b)
+        public void OnError(string Description, int SCODE)
         {
             if (m_OnErrorDelegate != null)
-                m_OnErrorDelegate(a, b);
+                m_OnErrorDelegate(Description, SCODE);
         }
 
         public void OnDetach()

@@ -19,12 +19,12 @@ namespace JALVAVAN {
         /// </summary>
         public int m_dwCookie;
         
-        public void OnError(string a, int b) {
+        public void OnError(string Description, int SCODE) {
             // Copied to a local so a handler removed between the check and the call does not
             // throw.
             _IJalvavanTextLEDEvents_OnErrorEventHandler handler = this.m_OnErrorDelegate;
             if ((handler != null)) {
-                handler(a, b);
+                handler(Description, SCODE);
             }
         }
         

@@ -9,17 +9,17 @@ namespace JALVAVAN;
 /// </summary>
 [ClassInterface(ClassInterfaceType.None)]
 internal sealed class _IJalvavanWeightSensorEvents_SinkHelper : _IJalvavanWeightSensorEvents {
-    public void OnWeightChange(double a) {
+    public void OnWeightChange(double Weight) {
         // An event with no handler stored is dropped silently, never treated as an error.
         if (m_OnWeightChangeDelegate != null) {
-            m_OnWeightChangeDelegate(a);
+            m_OnWeightChangeDelegate(Weight);
             return;
         }
     }
 
-    public void OnError(string a, int b) {
+    public void OnError(string Description, int SCODE) {
         if (m_OnErrorDelegate != null) {
-            m_OnErrorDelegate(a, b);
+            m_OnErrorDelegate(Description, SCODE);
             return;
         }
     }
