@@ -25,7 +25,7 @@ namespace JALVAVAN
         /// type's default.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         /// <summary>
@@ -34,7 +34,7 @@ namespace JALVAVAN
         /// no arguments and returns nothing to check.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavanAccelerometer.OnDetach();
         
@@ -44,7 +44,7 @@ namespace JALVAVAN
         /// of the same name, so code shared between boards cannot assume one type or one DispId.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32755)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32755)]
         public virtual extern double get_Acceleration([In()] int Index);
         
         /// <summary>

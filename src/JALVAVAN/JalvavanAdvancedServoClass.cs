@@ -22,7 +22,7 @@ namespace JALVAVAN
         /// number lets code open any of the boards the same way.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         /// <summary>
@@ -30,7 +30,7 @@ namespace JALVAVAN
         /// flag each time.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavanAdvancedServo.OnDetach();
         
@@ -40,7 +40,7 @@ namespace JALVAVAN
         /// late-bound access.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32752)]
         public virtual extern float get_MaxVelocity([In()] int Index);
         
         /// <summary>
@@ -48,7 +48,7 @@ namespace JALVAVAN
         /// property-put order, where the value is always the final argument.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32752)]
         public virtual extern void set_MaxVelocity([In()] int Index, [In()] float pVal);
         
         /// <summary>
@@ -56,14 +56,14 @@ namespace JALVAVAN
         /// accelerometer passed here must be narrowed, and precision beyond float is lost.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32753)]
         public virtual extern float get_Acceleration([In()] int Index);
         
         /// <summary>
         /// This setter is paired with get_Acceleration above through the shared DispId 32753.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32753)]
         public virtual extern void set_Acceleration([In()] int Index, [In()] float pVal);
         
         /// <summary>
@@ -71,7 +71,7 @@ namespace JALVAVAN
         /// as VARIANT_BOOL.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32754)]
         public virtual extern bool get_MotorEnabled([In()] int Index);
         
         /// <summary>
@@ -79,7 +79,7 @@ namespace JALVAVAN
         /// pairing as MaxVelocity.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32754)]
         public virtual extern void set_MotorEnabled([In()] int Index, [In()] bool pVal);
         
         /// <summary>

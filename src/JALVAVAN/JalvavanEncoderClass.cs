@@ -21,7 +21,7 @@ namespace JALVAVAN
         /// The encoder opens through the same DispId 32775 as the other boards.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         /// <summary>

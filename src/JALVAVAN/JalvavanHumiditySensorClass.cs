@@ -22,11 +22,11 @@ namespace JALVAVAN
         /// IJalvavan block. No reading member appears on this class.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         extern void JALVAVAN.IJalvavanHumiditySensor.OnDetach();
         

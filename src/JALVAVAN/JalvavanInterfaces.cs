@@ -10,7 +10,7 @@ namespace JALVAVAN
     /// or through IDispatch by DispId. In every interface in this file, member order fixes the
     /// vtable slots, so don't reorder, insert or remove members.
     /// </summary>
-    [ComImport, Guid("50484944-4745-5453-1000-000000000011"), TypeLibType((short) 0x1040)]
+    [ComImport, Guid("50484944-4745-5453-1000-000000000011"), TypeLibType(0x1040)]
     public interface IJalvavanAccelerometer : IJalvavan
     {
         /// <summary>
@@ -34,7 +34,7 @@ namespace JALVAVAN
         double get_Acceleration([In] int Index);
     }
 
-    [ComImport, TypeLibType((short) 0x1040), Guid("50484944-4745-5453-1000-00000000000C")]
+    [ComImport, TypeLibType(0x1040), Guid("50484944-4745-5453-1000-00000000000C")]
     public interface IJalvavanAdvancedServo : IJalvavan
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -63,7 +63,7 @@ namespace JALVAVAN
     /// This is the base interface for every device type here. Its Guid must match the driver's type
     /// library exactly, or the cast from the coclass fails at runtime.
     /// </summary>
-    [Guid("50484944-4745-5453-1000-000000000001"), TypeLibType((short) 0x1040), ComImport]
+    [Guid("50484944-4745-5453-1000-000000000001"), TypeLibType(0x1040), ComImport]
     public interface IJalvavan
     {
         [DispId(0x8001)]
@@ -94,7 +94,7 @@ namespace JALVAVAN
     /// controller uses 0x7ff4. DispIds are per interface, so the clash is harmless, but each value
     /// must match its own type library.
     /// </summary>
-    [ComImport, TypeLibType((short) 0x1040), Guid("50484944-4745-5453-1000-00000000000E")]
+    [ComImport, TypeLibType(0x1040), Guid("50484944-4745-5453-1000-00000000000E")]
     public interface IJalvavanEncoder : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -105,7 +105,7 @@ namespace JALVAVAN
         bool get_InputState([In] int Index);
     }
 
-    [ComImport, Guid("50484944-4745-5453-1000-000000000005"), TypeLibType((short) 0x1040)]
+    [ComImport, Guid("50484944-4745-5453-1000-000000000005"), TypeLibType(0x1040)]
     public interface IJalvavanHumiditySensor : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -114,7 +114,7 @@ namespace JALVAVAN
         void OnDetach();
     }
 
-    [ComImport, TypeLibType((short) 0x1040), Guid("50484944-4745-5453-1000-000000000003")]
+    [ComImport, TypeLibType(0x1040), Guid("50484944-4745-5453-1000-000000000003")]
     public interface IJalvavanInterfaceKit : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -153,7 +153,7 @@ namespace JALVAVAN
         bool this[[In] int Index] { [DispId(0x69), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] get; [DispId(0x69), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)] [param: In] set; }
     }
 
-    [Guid("50484944-4745-5453-1000-00000000000D"), TypeLibType((short) 0x1040), ComImport]
+    [Guid("50484944-4745-5453-1000-00000000000D"), TypeLibType(0x1040), ComImport]
     public interface IJalvavanLED : IJalvavan
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -162,7 +162,7 @@ namespace JALVAVAN
         void OnDetach();
     }
 
-    [ComImport, Guid("50484944-4745-5453-1000-000000000002"), TypeLibType((short) 0x1040)]
+    [ComImport, Guid("50484944-4745-5453-1000-000000000002"), TypeLibType(0x1040)]
     public interface IJalvavanManager : IEnumerable
     {
         /// <summary>
@@ -174,7 +174,7 @@ namespace JALVAVAN
         new IEnumerator GetEnumerator();
     }
 
-    [Guid("50484944-4745-5453-1000-000000000009"), TypeLibType((short) 0x1040), ComImport]
+    [Guid("50484944-4745-5453-1000-000000000009"), TypeLibType(0x1040), ComImport]
     public interface IJalvavanMarmot : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -183,7 +183,7 @@ namespace JALVAVAN
         void OnDetach();
     }
 
-    [Guid("50484944-4745-5453-1000-00000000000B"), TypeLibType((short) 0x1040), ComImport]
+    [Guid("50484944-4745-5453-1000-00000000000B"), TypeLibType(0x1040), ComImport]
     public interface IJalvavanMotorControl : IJalvavan
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -204,7 +204,7 @@ namespace JALVAVAN
         bool get_InputState([In] int Index);
     }
 
-    [ComImport, Guid("50484944-4745-5453-1000-000000000006"), TypeLibType((short) 0x1040)]
+    [ComImport, Guid("50484944-4745-5453-1000-000000000006"), TypeLibType(0x1040)]
     public interface IJalvavanPower : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -229,7 +229,7 @@ namespace JALVAVAN
         void set_RawPulseOff([In] int Index, [In] int pVal);
     }
 
-    [Guid("50484944-4745-5453-1000-000000000007"), TypeLibType((short) 0x1040), ComImport]
+    [Guid("50484944-4745-5453-1000-000000000007"), TypeLibType(0x1040), ComImport]
     public interface IJalvavanRFID : IJalvavan
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
@@ -238,7 +238,7 @@ namespace JALVAVAN
         void OnDetach();
     }
 
-    [Guid("50484944-4745-5453-1000-000000000004"), ComImport, TypeLibType((short) 0x1040)]
+    [Guid("50484944-4745-5453-1000-000000000004"), ComImport, TypeLibType(0x1040)]
     public interface IJalvavanServo : IJalvavan
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -257,7 +257,7 @@ namespace JALVAVAN
     /// Interface IJalvavanStepper
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-00000000000F")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(4160)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface IJalvavanStepper : IJalvavan
     {
@@ -266,14 +266,14 @@ namespace JALVAVAN
         /// IJalvavanStepper.Open
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
         
         /// <summary>
         /// IJalvavanStepper.OnDetach
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         void OnDetach();
         
@@ -281,49 +281,49 @@ namespace JALVAVAN
         /// IJalvavanStepper.Acceleration
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32752)]
         int get_Acceleration([System.Runtime.InteropServices.In()] int Index);
         
         /// <summary>
         /// IJalvavanStepper.Acceleration
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32752)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32752)]
         void set_Acceleration([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
         
         /// <summary>
         /// IJalvavanStepper.MotorSpeed
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32753)]
         int get_MotorSpeed([System.Runtime.InteropServices.In()] int Index);
         
         /// <summary>
         /// IJalvavanStepper.MotorSpeed
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32753)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32753)]
         void set_MotorSpeed([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
         
         /// <summary>
         /// IJalvavanStepper.Torque
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32754)]
         int get_Torque([System.Runtime.InteropServices.In()] int Index);
         
         /// <summary>
         /// IJalvavanStepper.Torque
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32754)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32754)]
         void set_Torque([System.Runtime.InteropServices.In()] int Index, [System.Runtime.InteropServices.In()] int pVal);
         
         /// <summary>
         /// IJalvavanStepper.InputState
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32758)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32758)]
         bool get_InputState([System.Runtime.InteropServices.In()] int Index);
     }
     
@@ -331,7 +331,7 @@ namespace JALVAVAN
     /// Interface IJalvavanTemperatureSensor
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000010")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(4160)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface IJalvavanTemperatureSensor : IJalvavan
     {
@@ -340,14 +340,14 @@ namespace JALVAVAN
         /// IJalvavanTemperatureSensor.Open
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
         
         /// <summary>
         /// IJalvavanTemperatureSensor.OnDetach
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         void OnDetach();
         
@@ -355,7 +355,7 @@ namespace JALVAVAN
         /// IJalvavanTemperatureSensor.Temperature
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32755)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32755)]
         double get_Temperature([System.Runtime.InteropServices.In()] int Index);
     }
     
@@ -363,7 +363,7 @@ namespace JALVAVAN
     /// Interface IJalvavanTextLCD
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-00000000000A")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(4160)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface IJalvavanTextLCD : IJalvavan
     {
@@ -372,14 +372,14 @@ namespace JALVAVAN
         /// IJalvavanTextLCD.Open
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
         
         /// <summary>
         /// IJalvavanTextLCD.OnDetach
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         void OnDetach();
     }
@@ -388,7 +388,7 @@ namespace JALVAVAN
     /// Interface IJalvavanTextLED
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000012")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(4160)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface IJalvavanTextLED : IJalvavan
     {
@@ -397,14 +397,14 @@ namespace JALVAVAN
         /// IJalvavanTextLED.Open
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
         
         /// <summary>
         /// IJalvavanTextLED.OnDetach
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         void OnDetach();
     }
@@ -413,7 +413,7 @@ namespace JALVAVAN
     /// Interface IJalvavanWeightSensor
     /// </summary>
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-1000-000000000008")]
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4160)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(4160)]
     [System.Runtime.InteropServices.ComImportAttribute()]
     public interface IJalvavanWeightSensor : IJalvavan
     {
@@ -422,14 +422,14 @@ namespace JALVAVAN
         /// IJalvavanWeightSensor.Open
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32775)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32775)]
         void Open([System.Runtime.InteropServices.In()] bool Locked, [System.Runtime.InteropServices.In(), System.Runtime.InteropServices.Optional()] int SerialNumber);
         
         /// <summary>
         /// IJalvavanWeightSensor.OnDetach
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.DispIdAttribute(((int)(32776)))]
+        [System.Runtime.InteropServices.DispIdAttribute(32776)]
         [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
         void OnDetach();
     }

@@ -16,7 +16,7 @@ namespace JALVAVAN {
 			// If the lookup fails, the exception leaves m_ConnectionPoint null, so the next add
 			// tries Init again.
 			m_ConnectionPointContainer.FindConnectionPoint(ref iidLookup, out preturnValue);
-			m_ConnectionPoint = (System.Runtime.InteropServices.UCOMIConnectionPoint) preturnValue;
+			m_ConnectionPoint = preturnValue;
 			// Created together with the connection point and cleared together in the remove
 			// methods, so the two fields are either both set or both null.
 			m_aEventSinkHelpers = new System.Collections.ArrayList();

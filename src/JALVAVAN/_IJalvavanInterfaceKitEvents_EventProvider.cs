@@ -32,7 +32,7 @@ namespace JALVAVAN
 			// The connection point found here is used by Advise and Unadvise for every later
 			// handler until it is released.
 			m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-			m_ConnectionPoint = (UCOMIConnectionPoint)tmpConnectionPoint;
+			m_ConnectionPoint = tmpConnectionPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -69,7 +69,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanInterfaceKitEvents_SinkHelper tmpSinkHelper = (_IJalvavanInterfaceKitEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnSensorChangeDelegate != null && tmpSinkHelper.m_OnSensorChangeDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnSensorChangeDelegate != null && tmpSinkHelper.m_OnSensorChangeDelegate.Equals(h))
 						{
 							// The helper leaves the list before Unadvise runs, so the entry is
 							// already gone if Unadvise throws.
@@ -114,7 +114,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanInterfaceKitEvents_SinkHelper tmpSinkHelper = (_IJalvavanInterfaceKitEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnInputChangeDelegate != null && tmpSinkHelper.m_OnInputChangeDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnInputChangeDelegate != null && tmpSinkHelper.m_OnInputChangeDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -156,7 +156,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanInterfaceKitEvents_SinkHelper tmpSinkHelper = (_IJalvavanInterfaceKitEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -196,7 +196,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanInterfaceKitEvents_SinkHelper tmpSinkHelper = (_IJalvavanInterfaceKitEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);

@@ -25,7 +25,7 @@ namespace JALVAVAN
 				0x20, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x02
 			 } );
 			m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-			m_ConnectionPoint = (UCOMIConnectionPoint)tmpConnectionPoint;
+			m_ConnectionPoint = tmpConnectionPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -52,7 +52,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanManagerEvents_SinkHelper tmpSinkHelper = (_IJalvavanManagerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnAttachDelegate != null && tmpSinkHelper.m_OnAttachDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnAttachDelegate != null && tmpSinkHelper.m_OnAttachDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -95,7 +95,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanManagerEvents_SinkHelper tmpSinkHelper = (_IJalvavanManagerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -138,7 +138,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanManagerEvents_SinkHelper tmpSinkHelper = (_IJalvavanManagerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);

@@ -23,7 +23,7 @@ namespace JALVAVAN
 				0x20, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x06
 			 } );
 			m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-			m_ConnectionPoint = (UCOMIConnectionPoint)tmpConnectionPoint;
+			m_ConnectionPoint = tmpConnectionPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -57,7 +57,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanPowerEvents_SinkHelper tmpSinkHelper = (_IJalvavanPowerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnCurrentChangeDelegate != null && tmpSinkHelper.m_OnCurrentChangeDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnCurrentChangeDelegate != null && tmpSinkHelper.m_OnCurrentChangeDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -101,7 +101,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanPowerEvents_SinkHelper tmpSinkHelper = (_IJalvavanPowerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -141,7 +141,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanPowerEvents_SinkHelper tmpSinkHelper = (_IJalvavanPowerEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);

@@ -12,7 +12,7 @@ namespace JALVAVAN {
 			System.Guid iidLookup;
 			iidLookup = new System.Guid(new System.Byte[]{0x44, 0x49, 0x48, 0x50, 0x45, 0x47, 0x53, 0x54, 0x20, 0x0, 0x0, 0x0, 0x0, 0x0, 0x0, 0x4});
 			m_ConnectionPointContainer.FindConnectionPoint(ref iidLookup, out preturnValue);
-			m_ConnectionPoint = (System.Runtime.InteropServices.UCOMIConnectionPoint) preturnValue;
+			m_ConnectionPoint = preturnValue;
 			m_aEventSinkHelpers = new System.Collections.ArrayList();
 		}
 		/// <summary>

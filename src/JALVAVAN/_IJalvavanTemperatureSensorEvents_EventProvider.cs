@@ -32,7 +32,7 @@ namespace JALVAVAN
 				0x20, 0x00, 0x00, 0x00, 0x00, 0x00, 0x00, 0x10
 			 } );
 			m_ConnectionPointContainer.FindConnectionPoint(ref tmpIID, out tmpConnectionPoint);
-			m_ConnectionPoint = (UCOMIConnectionPoint)tmpConnectionPoint;
+			m_ConnectionPoint = tmpConnectionPoint;
 			m_aEventSinkHelpers = new ArrayList();
 		}
 
@@ -67,7 +67,7 @@ namespace JALVAVAN
 						// other events leave this field null and are skipped. Delegate Equals
 						// matches on target and method, so a separately created but equal delegate
 						// also removes the subscription.
-						if((Object)tmpSinkHelper.m_OnTemperatureChangeDelegate != null && tmpSinkHelper.m_OnTemperatureChangeDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnTemperatureChangeDelegate != null && tmpSinkHelper.m_OnTemperatureChangeDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -111,7 +111,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanTemperatureSensorEvents_SinkHelper tmpSinkHelper = (_IJalvavanTemperatureSensorEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnErrorDelegate != null && tmpSinkHelper.m_OnErrorDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
@@ -151,7 +151,7 @@ namespace JALVAVAN
 					for(int i = 0; i < iEventSinkCount; i++)
 					{
 						_IJalvavanTemperatureSensorEvents_SinkHelper tmpSinkHelper = (_IJalvavanTemperatureSensorEvents_SinkHelper)m_aEventSinkHelpers[i];
-						if((Object)tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
+						if(tmpSinkHelper.m_OnDetachDelegate != null && tmpSinkHelper.m_OnDetachDelegate.Equals(h))
 						{
 							m_aEventSinkHelpers.RemoveAt(i);
 							m_ConnectionPoint.Unadvise(tmpSinkHelper.m_dwCookie);
