@@ -36,11 +36,9 @@ namespace JALVAVAN {
 				// One sink per handler, carrying only that handler's delegate. Its other delegate
 				// fields stay null, which the remove loops depend on.
 				_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = new _IJalvavanAdvancedServoEvents_SinkHelper();
-				System.Int32 iCookieValue;
 				// The cookie returned here is the only way to Unadvise this sink later, so it is
 				// stored on the sink before the sink is added to the list.
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnPositionChangeDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {
@@ -90,9 +88,7 @@ namespace JALVAVAN {
 					Init();
 				}
 				_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = new _IJalvavanAdvancedServoEvents_SinkHelper();
-				System.Int32 iCookieValue;
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnErrorDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {
@@ -127,9 +123,7 @@ namespace JALVAVAN {
 					Init();
 				}
 				_IJalvavanAdvancedServoEvents_SinkHelper __eventSinkHelper = new _IJalvavanAdvancedServoEvents_SinkHelper();
-				System.Int32 iCookieValue;
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnDetachDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {

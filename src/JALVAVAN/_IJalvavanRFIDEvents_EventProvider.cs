@@ -26,9 +26,7 @@ namespace JALVAVAN {
 					Init();
 				}
 				_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = new _IJalvavanRFIDEvents_SinkHelper();
-				System.Int32 iCookieValue;
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnTagDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {
@@ -69,9 +67,7 @@ namespace JALVAVAN {
 					Init();
 				}
 				_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = new _IJalvavanRFIDEvents_SinkHelper();
-				System.Int32 iCookieValue;
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnErrorDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {
@@ -106,9 +102,7 @@ namespace JALVAVAN {
 					Init();
 				}
 				_IJalvavanRFIDEvents_SinkHelper __eventSinkHelper = new _IJalvavanRFIDEvents_SinkHelper();
-				System.Int32 iCookieValue;
-				m_ConnectionPoint.Advise(__eventSinkHelper, out iCookieValue);
-				__eventSinkHelper.m_dwCookie = iCookieValue;
+				m_ConnectionPoint.Advise(__eventSinkHelper, out __eventSinkHelper.m_dwCookie);
 				__eventSinkHelper.m_OnDetachDelegate = eventHandler;
 				m_aEventSinkHelpers.Add(__eventSinkHelper);
 			} finally {
