@@ -10,35 +10,30 @@ internal sealed class _IJalvavanStepperEvents_SinkHelper : _IJalvavanStepperEven
     public void OnTorqueChange(int Index, int Torque) {
         if (m_OnTorqueChangeDelegate != null) {
             m_OnTorqueChangeDelegate(Index, Torque);
-            return;
         }
     }
 
     public void OnPositionChange(int Index, double Position) {
         if (m_OnPositionChangeDelegate != null) {
             m_OnPositionChangeDelegate(Index, Position);
-            return;
         }
     }
 
     public void OnInputChange(int Index, bool NewState) {
         if (m_OnInputChangeDelegate != null) {
             m_OnInputChangeDelegate(Index, NewState);
-            return;
         }
     }
 
     public void OnError(string Description, int SCODE) {
         if (m_OnErrorDelegate != null) {
             m_OnErrorDelegate(Description, SCODE);
-            return;
         }
     }
 
     public void OnDetach() {
         if (m_OnDetachDelegate != null) {
             m_OnDetachDelegate();
-            return;
         }
     }
 

@@ -13,21 +13,18 @@ internal sealed class _IJalvavanWeightSensorEvents_SinkHelper : _IJalvavanWeight
         // An event with no handler stored is dropped silently, never treated as an error.
         if (m_OnWeightChangeDelegate != null) {
             m_OnWeightChangeDelegate(Weight);
-            return;
         }
     }
 
     public void OnError(string Description, int SCODE) {
         if (m_OnErrorDelegate != null) {
             m_OnErrorDelegate(Description, SCODE);
-            return;
         }
     }
 
     public void OnDetach() {
         if (m_OnDetachDelegate != null) {
             m_OnDetachDelegate();
-            return;
         }
     }
 
