@@ -9,8 +9,8 @@ namespace JALVAVAN
     /// <summary>
     /// Class JalvavanAccelerometerClass
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
-    [System.Runtime.InteropServices.ClassInterfaceAttribute(((short)(0)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-3000-000000000011")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("JALVAVAN._IJalvavanAccelerometerEvents\0\0")]
     [System.Runtime.InteropServices.ComImportAttribute()]
@@ -29,13 +29,13 @@ namespace JALVAVAN
         public virtual extern void Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         /// <summary>
-        /// The TypeLibFunc value 1 is TypeLibFuncFlags.FRestricted, carried over from the type
+        /// The TypeLibFunc flag FRestricted is carried over from the type
         /// library. It marks OnDetach as not meant for macro or scripting clients. The call takes
         /// no arguments and returns nothing to check.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         extern void JALVAVAN.IJalvavanAccelerometer.OnDetach();
         
         /// <summary>
@@ -129,7 +129,7 @@ namespace JALVAVAN
         /// two should be kept in step.
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         extern void JALVAVAN.IJalvavan.OnDetach();
         
         /// <summary>

@@ -7,12 +7,12 @@ using System.Runtime.CompilerServices;
 namespace JALVAVAN
 {
 	/// <summary>
-	/// This is a dispatch-only source interface (InterfaceType 2), so events arrive by DispId; the
+	/// This is a dispatch-only source interface (InterfaceIsIDispatch), so events arrive by DispId; the
 	/// ids below must match the library.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000011")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanAccelerometerEvents
     {
@@ -50,7 +50,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanAccelerometerEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanAccelerometerEvents_Event
     {

@@ -10,8 +10,8 @@ namespace JALVAVAN
 	/// Dispatch-only source interface; events are matched by DispId, so keep 1 to 3 unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-00000000000C")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanAdvancedServoEvents
     {
@@ -48,7 +48,7 @@ namespace JALVAVAN
 	/// connects it through the event provider.
 	/// </summary>
 	[ComEventInterface(typeof(_IJalvavanAdvancedServoEvents), typeof(_IJalvavanAdvancedServoEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanAdvancedServoEvents_Event
     {

@@ -22,7 +22,7 @@ namespace JALVAVAN
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavanEncoder.OnDetach();
 
 		/// <summary>

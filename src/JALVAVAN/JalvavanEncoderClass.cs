@@ -9,8 +9,8 @@ namespace JALVAVAN
     /// <summary>
     /// Class JalvavanEncoderClass
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
-    [System.Runtime.InteropServices.ClassInterfaceAttribute(((short)(0)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-3000-00000000000E")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("JALVAVAN._IJalvavanEncoderEvents\0\0")]
     [System.Runtime.InteropServices.ComImportAttribute()]
@@ -88,7 +88,7 @@ namespace JALVAVAN
         extern void JALVAVAN.IJalvavan.Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         extern void JALVAVAN.IJalvavan.OnDetach();
     }
 }

@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// agree.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-00000000000E")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanEncoderEvents
     {
@@ -45,7 +45,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanEncoderEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanEncoderEvents_Event
     {

@@ -9,8 +9,8 @@ namespace JALVAVAN
     /// <summary>
     /// Class JalvavanHumiditySensorClass
     /// </summary>
-    [System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(2)))]
-    [System.Runtime.InteropServices.ClassInterfaceAttribute(((short)(0)))]
+    [System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate)]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     [System.Runtime.InteropServices.GuidAttribute("50484944-4745-5453-3000-000000000005")]
     [System.Runtime.InteropServices.ComSourceInterfacesAttribute("JALVAVAN._IJalvavanHumiditySensorEvents\0\0")]
     [System.Runtime.InteropServices.ComImportAttribute()]
@@ -27,7 +27,7 @@ namespace JALVAVAN
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         extern void JALVAVAN.IJalvavanHumiditySensor.OnDetach();
         
         /// <summary>
@@ -86,7 +86,7 @@ namespace JALVAVAN
         extern void JALVAVAN.IJalvavan.Open([In()] bool Locked, [In(), Optional()] int SerialNumber);
         
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         extern void JALVAVAN.IJalvavan.OnDetach();
         
         /// <summary>

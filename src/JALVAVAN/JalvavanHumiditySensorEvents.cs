@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// 4 unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000005")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanHumiditySensorEvents
     {
@@ -36,7 +36,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanHumiditySensorEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanHumiditySensorEvents_Event
     {

@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000003")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanInterfaceKitEvents
     {
@@ -38,7 +38,7 @@ namespace JALVAVAN
 	/// connects it through the event provider.
 	/// </summary>
 	[ComEventInterface(typeof(_IJalvavanInterfaceKitEvents), typeof(_IJalvavanInterfaceKitEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanInterfaceKitEvents_Event
     {

@@ -21,10 +21,10 @@ namespace JALVAVAN
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
         /// <summary>
-        /// TypeLibFunc 1 marks the function as restricted, so scripting clients don't see it. It
+        /// FRestricted marks the function as restricted, so scripting clients don't see it. It
         /// keeps DispId 0x8008 to match the base declaration.
         /// </summary>
-        [TypeLibFunc((short) 1), DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void OnDetach();
         /// <summary>
         /// C# has no indexed properties, so the indexed COM property appears as a get_ method with
@@ -39,7 +39,7 @@ namespace JALVAVAN
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 1), DispId(0x8008)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(0x8008)]
         void OnDetach();
         /// <summary>
         /// A getter and setter that share a DispId form one COM property, with get and set as its
@@ -85,7 +85,7 @@ namespace JALVAVAN
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008), TypeLibFunc((short) 1)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         void OnDetach();
     }
 
@@ -99,7 +99,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 1)]
+        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         [SpecialName, DispId(0x68), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         bool get_InputState([In] int Index);
@@ -110,7 +110,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [TypeLibFunc((short) 1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
         void OnDetach();
     }
 
@@ -119,7 +119,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 1)]
+        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         [DispId(0x68), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), SpecialName]
         bool get_InputState([In] int Index);
@@ -158,7 +158,7 @@ namespace JALVAVAN
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [TypeLibFunc((short) 1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
         void OnDetach();
     }
 
@@ -179,7 +179,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [TypeLibFunc((short) 1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
         void OnDetach();
     }
 
@@ -188,7 +188,7 @@ namespace JALVAVAN
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 1)]
+        [DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         /// <summary>
         /// On the motor controller, Acceleration is an int and takes DispId 0x7ff0. On the advanced
@@ -209,7 +209,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [TypeLibFunc((short) 1), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008)]
         void OnDetach();
         /// <summary>
         /// Power outputs number their DispIds from 1 rather than the 0x7ff0 range. The Frequency,
@@ -234,7 +234,7 @@ namespace JALVAVAN
     {
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8007)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [TypeLibFunc((short) 1), DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [TypeLibFunc(TypeLibFuncFlags.FRestricted), DispId(0x8008), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void OnDetach();
     }
 
@@ -243,7 +243,7 @@ namespace JALVAVAN
     {
         [DispId(0x8007), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Open([In] bool Locked, [In, Optional] int SerialNumber);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008), TypeLibFunc((short) 1)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x8008), TypeLibFunc(TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         /// <summary>
         /// The indexer, named so that Visual Basic reads and writes Servo.MotorPosition(Index);
@@ -274,7 +274,7 @@ namespace JALVAVAN
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         
         /// <summary>
@@ -348,7 +348,7 @@ namespace JALVAVAN
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         void OnDetach();
         
         /// <summary>
@@ -380,7 +380,7 @@ namespace JALVAVAN
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         void OnDetach();
     }
     
@@ -405,7 +405,7 @@ namespace JALVAVAN
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         void OnDetach();
     }
     
@@ -430,7 +430,7 @@ namespace JALVAVAN
         /// </summary>
         [System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         [System.Runtime.InteropServices.DispIdAttribute(32776)]
-        [System.Runtime.InteropServices.TypeLibFuncAttribute(((short)(1)))]
+        [System.Runtime.InteropServices.TypeLibFuncAttribute(System.Runtime.InteropServices.TypeLibFuncFlags.FRestricted)]
         void OnDetach();
     }
 }

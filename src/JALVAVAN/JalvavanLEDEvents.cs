@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-00000000000D")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanLEDEvents
     {
@@ -28,7 +28,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanLEDEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanLEDEvents_Event
     {

@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000002")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanManagerEvents
     {
@@ -34,7 +34,7 @@ namespace JALVAVAN
 	/// connects it through the event provider.
 	/// </summary>
 	[ComEventInterface(typeof(_IJalvavanManagerEvents), typeof(_IJalvavanManagerEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanManagerEvents_Event
     {

@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000009")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanMarmotEvents
     {
@@ -40,7 +40,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanMarmotEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanMarmotEvents_Event
     {

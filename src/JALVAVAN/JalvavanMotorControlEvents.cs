@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// to 5 unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-00000000000B")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanMotorControlEvents
     {
@@ -40,7 +40,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanMotorControlEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanMotorControlEvents_Event
     {

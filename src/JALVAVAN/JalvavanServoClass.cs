@@ -10,7 +10,7 @@ namespace JALVAVAN
 	/// JalvavanServo COM Class
 	/// </sumary>
 	[Guid("50484944-4745-5453-3000-000000000004")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanServoEvents\0\0")]
     public class JalvavanServoClass : JalvavanServo, IJalvavanServo, _IJalvavanServoEvents_Event, IJalvavan
@@ -39,7 +39,7 @@ namespace JALVAVAN
 		/// Restricted in the type library.
 		/// </summary>
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		public virtual void OnDetach() { ((IJalvavanServo)device).OnDetach(); }
 
 		/// <summary>
@@ -102,7 +102,7 @@ namespace JALVAVAN
 		/// </summary>
 		void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber) { ((IJalvavan)device).Open(Locked, SerialNumber); }
 
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		void IJalvavan.OnDetach() { ((IJalvavan)device).OnDetach(); }
 
 		/// <summary>

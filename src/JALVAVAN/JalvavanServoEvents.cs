@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000004")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanServoEvents
     {
@@ -30,7 +30,7 @@ namespace JALVAVAN
 	/// it through the event provider.
 	/// </summary>
 	[ComEventInterface(typeof(_IJalvavanServoEvents), typeof(_IJalvavanServoEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanServoEvents_Event
     {

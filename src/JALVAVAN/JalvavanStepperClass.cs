@@ -10,7 +10,7 @@ namespace JALVAVAN
 	/// JalvavanStepper COM Class
 	/// </sumary>
 	[Guid("50484944-4745-5453-3000-00000000000F")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanStepperEvents\0\0")]
 	[ComImport()]
@@ -25,12 +25,12 @@ namespace JALVAVAN
 		public extern virtual void Open([In] bool Locked, [Optional] [In] int SerialNumber);
 
 		/// <summary>
-		/// TypeLibFunc(1) marks this as restricted in the type library, so scripting clients do not
+		/// FRestricted marks this as restricted in the type library, so scripting clients do not
 		/// see it, though .NET callers can still invoke it.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavanStepper.OnDetach();
 
 		//
@@ -159,7 +159,7 @@ namespace JALVAVAN
 		/// This explicit OnDetach is also restricted, matching the public one.
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavan.OnDetach();
 
 		/// <summary>

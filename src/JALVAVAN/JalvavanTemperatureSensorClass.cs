@@ -10,7 +10,7 @@ namespace JALVAVAN
 	/// JalvavanTemperatureSensor COM Class
 	/// </sumary>
 	[Guid("50484944-4745-5453-3000-000000000010")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanTemperatureSensorEvents\0\0")]
 	[ComImport()]
@@ -29,7 +29,7 @@ namespace JALVAVAN
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavanTemperatureSensor.OnDetach();
 
 		//
@@ -98,7 +98,7 @@ namespace JALVAVAN
 		extern void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber);
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavan.OnDetach();
 
 		/// <summary>

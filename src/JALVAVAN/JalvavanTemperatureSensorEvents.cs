@@ -11,8 +11,8 @@ namespace JALVAVAN
 	/// to 3 unchanged.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000010")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
     public interface _IJalvavanTemperatureSensorEvents
     {
@@ -34,7 +34,7 @@ namespace JALVAVAN
 	/// runtime connects it through the event provider.
 	/// </summary>
 	[ComEventInterface(typeof(_IJalvavanTemperatureSensorEvents), typeof(_IJalvavanTemperatureSensorEvents_EventProvider))]
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanTemperatureSensorEvents_Event
     {

@@ -10,7 +10,7 @@ namespace JALVAVAN
 	/// JalvavanTextLCD COM Class
 	/// </sumary>
 	[Guid("50484944-4745-5453-3000-00000000000A")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanTextLCDEvents\0\0")]
 	[ComImport()]
@@ -29,7 +29,7 @@ namespace JALVAVAN
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavanTextLCD.OnDetach();
 
 		//
@@ -89,7 +89,7 @@ namespace JALVAVAN
 		extern void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber);
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavan.OnDetach();
 
 		/// <summary>

@@ -10,7 +10,7 @@ namespace JALVAVAN
 	/// JalvavanWeightSensor COM Class
 	/// </sumary>
 	[Guid("50484944-4745-5453-3000-000000000008")]
-	[TypeLibType(2)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
 	[ComSourceInterfaces("JALVAVAN._IJalvavanWeightSensorEvents\0\0")]
 	[ComImport()]
@@ -29,7 +29,7 @@ namespace JALVAVAN
 		/// </summary>
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
 		[DispId(32776)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavanWeightSensor.OnDetach();
 
 		//
@@ -89,7 +89,7 @@ namespace JALVAVAN
 		extern void IJalvavan.Open([In] bool Locked, [Optional] [In] int SerialNumber);
 
 		[MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
-		[TypeLibFunc(1)]
+		[TypeLibFunc(TypeLibFuncFlags.FRestricted)]
 		extern void IJalvavan.OnDetach();
 
 		/// <summary>

@@ -10,8 +10,8 @@ namespace JALVAVAN
 	/// Event ids here must match the library's source interface, since dispatch is by DispId.
 	/// </summary>
 	[Guid("50484944-4745-5453-2000-000000000008")]
-	[TypeLibType(4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComVisible(false)]
 	[ComImport()]
     public interface _IJalvavanWeightSensorEvents
@@ -32,7 +32,7 @@ namespace JALVAVAN
 	/// <summary>
 	/// Event view of _IJalvavanWeightSensorEvents for .NET clients (WithEvents, +=).
 	/// </summary>
-	[TypeLibType(16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
     public interface _IJalvavanWeightSensorEvents_Event
     {
