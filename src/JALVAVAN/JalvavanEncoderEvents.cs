@@ -37,7 +37,7 @@ namespace JALVAVAN
     }
 
 	/// <summary>
-	/// Not exposed to COM; only the detach handler is declared in this file.
+	/// Not exposed to COM; the other handlers follow the event view below.
 	/// </summary>
 	[ComVisible(false)]
 	public delegate void _IJalvavanEncoderEvents_OnDetachEventHandler();

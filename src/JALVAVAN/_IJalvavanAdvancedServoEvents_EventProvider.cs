@@ -10,7 +10,7 @@ namespace JALVAVAN {
 		private void Init() {
 			System.Runtime.InteropServices.UCOMIConnectionPoint preturnValue = null;
 			System.Guid iidLookup;
-			// Identifies the outgoing event interface. The three providers differ only in the
+			// Identifies the outgoing event interface. The event providers differ only in the
 			// final byte, so each one binds to its own interface.
 			iidLookup = new System.Guid(new System.Byte[]{0x44, 0x49, 0x48, 0x50, 0x45, 0x47, 0x53, 0x54, 0x20, 0x0, 0x0, 0x0, 0x0, 0x0, 0x0, 0xc});
 			// If the lookup fails, the exception leaves m_ConnectionPoint null, so the next add
