@@ -6,9 +6,9 @@ using System.Runtime.CompilerServices;
 
 namespace JALVAVAN
 {
-	/// <sumary>
+	/// <summary>
 	/// JalvavanEncoder COM Class
-	/// </sumary>
+	/// </summary>
 	// The attributes and the rest of this class (Open, InputState, IJalvavan) stand in JalvavanEncoderClass.cs.
     public partial class JalvavanEncoderClass : JalvavanEncoder, IJalvavanEncoder
     {

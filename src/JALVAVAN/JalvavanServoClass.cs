@@ -6,9 +6,9 @@ using System.Runtime.CompilerServices;
 
 namespace JALVAVAN
 {
-	/// <sumary>
+	/// <summary>
 	/// JalvavanServo COM Class
-	/// </sumary>
+	/// </summary>
 	[Guid("50484944-4745-5453-3000-000000000004")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]

@@ -6,9 +6,9 @@ using System.Runtime.CompilerServices;
 
 namespace JALVAVAN
 {
-	/// <sumary>
+	/// <summary>
 	/// JalvavanTextLED COM Class
-	/// </sumary>
+	/// </summary>
 	[Guid("50484944-4745-5453-3000-000000000012")]
 	[TypeLibType(TypeLibTypeFlags.FCanCreate)]
 	[ClassInterface(ClassInterfaceType.None)]
